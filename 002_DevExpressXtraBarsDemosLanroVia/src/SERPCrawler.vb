@@ -1,0 +1,68 @@
+Imports DevExpress
+Imports System.Drawing
+Imports System.Windows.Forms
+
+Public Class SERPCrawler
+    Dim tmp As New SERPCollector
+    Dim backBrush1 As New SolidBrush(Color.FromArgb(230, 230, 230))
+    Dim backBrush2 As New SolidBrush(Color.FromArgb(255, 255, 255))
+    Dim backBrush3 As New SolidBrush(Color.FromArgb(253, 192, 47))
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        tmp.refProject = Utilities.TheProject
+        tmp.name = "1000 siti"
+        tmp.Engine = "google"
+        tmp.Keyword = lblKey.Text
+        tmp.Language = "it"
+        tmp.ExitWhenFound = False
+        tmp.StoreResults = True
+        tmp.SiteToCheck = ""
+        tmp.ResultLimit = 1000
+        tmp.isPR = False
+        ' Remove before adding, so that clicking again on the same reused collector does not
+        ' attach a second copy of each handler, which would run DataReaded, and its message, once
+        ' per click.
+        RemoveHandler tmp.ProgressChanged, AddressOf RefreshResults
+        RemoveHandler tmp.DataReaded, AddressOf DataReaded
+        AddHandler tmp.ProgressChanged, AddressOf RefreshResults
+        AddHandler tmp.DataReaded, AddressOf DataReaded
+        tmp.Start()
+    End Sub
+    Sub RefreshResults(ByVal sender As Object)
+
+    End Sub
+    Sub DataReaded(ByVal sender As Object)
+
+        lbGoogle.DataSource = tmp.Links
+        MessageBox.Show("finito")
+    End Sub
+
+    Private Sub SERPCrawler_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+
+    End Sub
+
+    Private Sub lbGoogle_DrawItem(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.ListBoxDrawItemEventArgs) Handles lbGoogle.DrawItem
+        Dim l As String = lbGoogle.GetItemText(e.Index)
+        ' The selected row gets the orange brush, a 3D border and bold text. Setting Handled stops
+        ' the list drawing its default item over it.
+        If (e.State And DrawItemState.Selected) Then
+            e.Cache.FillRectangle(backBrush3, e.Bounds)
+
+            ControlPaint.DrawBorder3D(e.Graphics, e.Bounds)
+            ' Shown numbers are one-based: index 0 appears as "1) ".
+            e.Cache.DrawString((e.Index + 1).ToString & ") " & l, New System.Drawing.Font(e.Appearance.Font.Name, e.Appearance.Font.Size, FontStyle.Bold), New System.Drawing.SolidBrush(System.Drawing.Color.Black), e.Bounds, e.Appearance.GetStringFormat())
+            e.Handled = True
+        Else
+            ' Even zero-based indexes get the grey brush, so shown rows 1, 3, 5 are grey and rows
+            ' 2, 4, 6 are white.
+            If (e.Index Mod 2 = 0) Then
+                e.Cache.FillRectangle(backBrush1, e.Bounds)
+            Else
+                e.Cache.FillRectangle(backBrush2, e.Bounds)
+            End If
+            e.Cache.DrawString((e.Index + 1).ToString & ") " & l, e.Appearance.Font, New System.Drawing.SolidBrush(System.Drawing.Color.Black), e.Bounds, e.Appearance.GetStringFormat())
+            e.Handled = True
+        End If
+
+
+    End Sub
+End Class
