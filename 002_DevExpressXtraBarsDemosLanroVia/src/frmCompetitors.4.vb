@@ -61,7 +61,7 @@ Partial Public Class frmCompetitors
                     rptChild.MSNCh.SeriesTemplate.ValueDataMembers.AddRange(New String() {"Position"})
                 End If
                 'YAHOO
-                If Utilities.TheProject.isGoogle Then
+                If Utilities.TheProject.isYahoo Then
                     rptChild.YahooCh.Series.Clear()
                     rptChild.YahooCh.DataSource = s.YahooGraphData
                     rptChild.YahooCh.SeriesDataMember = "Site"
