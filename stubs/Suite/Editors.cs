@@ -200,6 +200,14 @@ namespace DevExpress.XtraEditors {
             ScrollBars = ScrollBars.Vertical;
             AcceptsReturn = true;
         }
+
+        /// <summary>
+        /// Lines end with CR LF, as the screens expect, also where the text box types LF alone.
+        /// </summary>
+        public override string Text {
+            get { return System.Text.RegularExpressions.Regex.Replace(base.Text, "(?<!\r)\n", "\r\n"); }
+            set { base.Text = value; }
+        }
     }
 
     public class CheckEdit : CheckBox {

@@ -61,7 +61,10 @@ namespace WebStandIn {
                     Uri uri = target.StartsWith("http://", StringComparison.OrdinalIgnoreCase)
                         ? new Uri(target)
                         : new Uri("http://" + (host ?? "localhost") + target);
-                    Write(stream, Answer(uri, headers));
+                    Response response = Answer(uri, headers);
+                    // A host the corpus lacks cannot be reached: the connection closes unanswered.
+                    if (response != null)
+                        Write(stream, response);
                 } catch (IOException) {
                 }
             }
@@ -94,7 +97,7 @@ namespace WebStandIn {
                 headers.TryGetValue("User-Agent", out agent);
             bool googlebot = agent != null && agent.IndexOf("Googlebot", StringComparison.OrdinalIgnoreCase) >= 0;
             if (!corpus.HasHost(host))
-                return new Response(502, "text/plain", Encoding.ASCII.GetBytes("Host not found: " + host));
+                return null;
             string file = corpus.FindFile(host, path, googlebot);
             if (file == null)
                 return new Response(404, "text/plain", Encoding.ASCII.GetBytes("Not found: " + path));
