@@ -91,7 +91,7 @@ Public Module TestSupport
     Public Class User
         Implements IDisposable
         Private ReadOnly timer As New System.Windows.Forms.Timer With {.Interval = 50}
-        Private ReadOnly answers As New List(Of Func(Of Form, Boolean))
+        Private ReadOnly answers As New List(Of KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form)))
         Public ReadOnly Messages As New List(Of String)
         Public MessageAnswer As DialogResult = DialogResult.OK
 
@@ -101,13 +101,8 @@ Public Module TestSupport
         End Sub
 
         Public Function OnForm(Of T As Form)(ByVal action As Action(Of T)) As User
-            answers.Add(Function(f)
-                            If TypeOf f Is T AndAlso f.Visible Then
-                                action(CType(f, T))
-                                Return True
-                            End If
-                            Return False
-                        End Function)
+            answers.Add(New KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form))(
+                        Function(f) TypeOf f Is T, Sub(f) action(CType(f, T))))
             Return Me
         End Function
 
@@ -115,30 +110,35 @@ Public Module TestSupport
         ''' Types a path and picks a file type in the next file dialog, then confirms it.
         ''' </summary>
         Public Function OnFileDialog(ByVal path As String, Optional ByVal filterIndex As Integer = 1) As User
-            answers.Add(Function(f)
-                            If f.GetType().Name <> "DialogForm" OrElse Not f.Visible Then Return False
+            answers.Add(New KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form))(
+                        Function(f) f.GetType().Name = "DialogForm",
+                        Sub(f)
                             Dim dialog As Object = FieldOf(f, "owner")
                             If filterIndex > 0 Then CType(FieldOf(dialog, "fileTypeComboBox"), ComboBox).SelectedIndex = filterIndex - 1
                             CType(FieldOf(dialog, "fileNameComboBox"), ComboBox).Text = path
                             CType(FieldOf(dialog, "openSaveButton"), Button).PerformClick()
-                            Return True
-                        End Function)
+                        End Sub))
             Return Me
         End Function
 
+        ''' <summary>
+        ''' Answers the visible forms. An answer runs later from the form's message queue, so that the
+        ''' dialogs it opens are answered too: a timer does not tick again while its Tick runs.
+        ''' </summary>
         Private Sub Tick(ByVal sender As Object, ByVal e As EventArgs)
             For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
+                If Not f.Visible Then Continue For
+                If f.GetType().Name = "MessageBoxForm" Then
                     Messages.Add(CStr(FieldOf(f, "msgbox_text")))
                     f.DialogResult = MessageAnswer
                     Continue For
                 End If
-                For Each answer As Func(Of Form, Boolean) In answers.ToList()
-                    If answer(f) Then
-                        answers.Remove(answer)
-                        Exit For
-                    End If
-                Next
+                Dim index As Integer = answers.FindIndex(Function(a) a.Key(f))
+                If index >= 0 Then
+                    f.BeginInvoke(answers(index).Value, f)
+                    answers.RemoveAt(index)
+                    Exit For
+                End If
             Next
         End Sub
 
