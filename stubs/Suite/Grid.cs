@@ -332,7 +332,7 @@ namespace DevExpress.XtraGrid.Views.Base {
                 table.Columns.Clear();
                 foreach (GridColumn column in shown) {
                     DataGridViewColumn tableColumn = column.ColumnEdit is RepositoryItemHyperLinkEdit
-                        ? (DataGridViewColumn)new DataGridViewLinkColumn { TrackVisitedState = false }
+                        ? (DataGridViewColumn)new DataGridViewLinkColumn()
                         : new DataGridViewTextBoxColumn();
                     tableColumn.HeaderText = column.Caption;
                     tableColumn.Name = column.Name;

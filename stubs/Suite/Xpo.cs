@@ -148,7 +148,8 @@ namespace DevExpress.Xpo {
 
         void Write() {
             string temp = path + ".tmp";
-            XmlWriterSettings settings = new XmlWriterSettings { Indent = true };
+            // Carriage returns are written as character references, so that text keeps its CR LF line ends.
+            XmlWriterSettings settings = new XmlWriterSettings { Indent = true, NewLineHandling = NewLineHandling.Entitize };
             using (XmlWriter writer = XmlWriter.Create(temp, settings)) {
                 writer.WriteStartElement("store");
                 writer.WriteAttributeString("lastOid", lastOid.ToString(CultureInfo.InvariantCulture));
