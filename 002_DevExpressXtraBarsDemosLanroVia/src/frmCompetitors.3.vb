@@ -500,10 +500,9 @@ Partial Public Class frmCompetitors
             If sfd.CheckPathExists Then
 
                 ' The Select below numbers its cases by the full filter list. In the free list,
-                ' index 2 is Text, which would otherwise reach the PDF case. Index 0 matches no
-                ' case.
+                ' index 2 is Text, which would otherwise reach the PDF case; it is Text's index 5.
                 If FreeVer AndAlso sfd.FilterIndex > 1 Then
-                    sfd.FilterIndex = 0
+                    sfd.FilterIndex = 5
                 End If
                 ' Progress and userAction are hidden so the exported document holds only result
                 ' data. They are shown again afterwards in every path, including cancel and a

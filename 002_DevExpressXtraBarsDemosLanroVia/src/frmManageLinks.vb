@@ -128,7 +128,7 @@ Public Class frmManageLinks
         If Not sdlg.FileName = "" Then
             If sdlg.CheckPathExists Then
                 If Utilities.FreeVer AndAlso sdlg.FilterIndex > 1 Then
-                    sdlg.FilterIndex = 0
+                    sdlg.FilterIndex = 5
                 End If
                 ' FilterIndex is 1-based, and these cases follow the order of the full filter
                 ' list.
@@ -161,7 +161,7 @@ Public Class frmManageLinks
         If Not sdlg.FileName = "" Then
             If sdlg.CheckPathExists Then
                 If Utilities.FreeVer AndAlso sdlg.FilterIndex > 1 Then
-                    sdlg.FilterIndex = 0
+                    sdlg.FilterIndex = 5
                 End If
                 Select Case sdlg.FilterIndex
                     Case 1
