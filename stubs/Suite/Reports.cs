@@ -99,11 +99,13 @@ namespace DevExpress.XtraReports.UI {
         public void EndInit() { chart.EndInit(); }
 
         internal override void Draw(XGraphics graphics, double x, double y) {
-            int width = Math.Max(Size.Width, 1) * 2, height = Math.Max(Size.Height, 1) * 2;
+            // Drawn at twice the size, so that the picture stays sharp in the PDF.
+            int width = Math.Max(Size.Width, 1), height = Math.Max(Size.Height, 1);
             MemoryStream png = new MemoryStream();
-            using (Bitmap bitmap = new Bitmap(width, height)) {
+            using (Bitmap bitmap = new Bitmap(width * 2, height * 2)) {
                 using (Graphics bitmapGraphics = Graphics.FromImage(bitmap)) {
                     bitmapGraphics.Clear(Color.White);
+                    bitmapGraphics.ScaleTransform(2, 2);
                     chart.Draw(bitmapGraphics, new Rectangle(0, 0, width, height));
                 }
                 bitmap.Save(png, ImageFormat.Png);
