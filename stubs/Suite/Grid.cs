@@ -82,10 +82,23 @@ namespace DevExpress.XtraGrid {
         public object DataSource {
             get { return dataSource; }
             set {
+                IBindingList bound = List as IBindingList;
+                if (bound != null)
+                    bound.ListChanged -= OnListChanged;
                 dataSource = value;
+                bound = List as IBindingList;
+                if (bound != null)
+                    bound.ListChanged += OnListChanged;
                 if (mainView != null)
                     mainView.OnDataSourceChanged();
             }
+        }
+
+        /// <summary>
+        /// A bound list that tells of its changes is shown again at once.
+        /// </summary>
+        void OnListChanged(object sender, ListChangedEventArgs e) {
+            RefreshDataSource();
         }
 
         internal IList List {
@@ -264,6 +277,7 @@ namespace DevExpress.XtraGrid.Views.Base {
         readonly ViewOptionsBehavior optionsBehavior;
         readonly HashSet<object> editedRows = new HashSet<object>();
         object newRow;
+        bool addingRow;
         List<object> rows = new List<object>();
         List<GridColumn> shownColumns = new List<GridColumn>();
         DataGridView table;
@@ -356,6 +370,8 @@ namespace DevExpress.XtraGrid.Views.Base {
         /// Reads the rows again from the data source, sorts them, and shows their current values.
         /// </summary>
         public override void RefreshData() {
+            if (addingRow)
+                return;
             IList list = GridControl == null ? null : GridControl.List;
             List<object> shown = new List<object>();
             if (list != null) {
@@ -429,7 +445,13 @@ namespace DevExpress.XtraGrid.Views.Base {
         void OnNewRowNeeded(object sender, DataGridViewRowEventArgs e) {
             IBindingList list = GridControl.List as IBindingList;
             if (list != null) {
-                newRow = list.AddNew();
+                // The list tells of the new row; the table already shows it.
+                addingRow = true;
+                try {
+                    newRow = list.AddNew();
+                } finally {
+                    addingRow = false;
+                }
                 rows.Add(newRow);
                 editedRows.Add(newRow);
             }
