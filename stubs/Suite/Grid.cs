@@ -321,8 +321,9 @@ namespace DevExpress.XtraGrid.Views.Base {
             this.table = table;
             table.CellValueNeeded += OnCellValueNeeded;
             table.CellValuePushed += OnCellValuePushed;
-            table.NewRowNeeded += OnNewRowNeeded;
-            table.RowValidated += OnRowValidated;
+            table.NewRowNeeded += (sender, e) => OnNewRowNeeded();
+            table.UserAddedRow += (sender, e) => OnNewRowNeeded();
+            table.RowValidated += (sender, e) => EndRowEdits();
             table.CancelRowEdit += OnCancelRowEdit;
             table.CurrentCellChanged += (sender, e) => UpdateFocusedRow();
             table.CellBeginEdit += OnCellBeginEdit;
@@ -419,6 +420,7 @@ namespace DevExpress.XtraGrid.Views.Base {
                 return;
             int previous = focusedRowHandle;
             focusedRowHandle = handle;
+            EndRowEdits();
             FocusedRowChangedEventHandler handler = FocusedRowChanged;
             if (handler != null && handle != InvalidRowHandle)
                 handler(this, new FocusedRowChangedEventArgs(previous, handle));
@@ -442,9 +444,13 @@ namespace DevExpress.XtraGrid.Views.Base {
             }
         }
 
-        void OnNewRowNeeded(object sender, DataGridViewRowEventArgs e) {
+        /// <summary>
+        /// The user starts a row in the new-item row: a new object is added to the list (Mono's
+        /// table tells of it as an added row).
+        /// </summary>
+        void OnNewRowNeeded() {
             IBindingList list = GridControl.List as IBindingList;
-            if (list != null) {
+            if (list != null && newRow == null) {
                 // The list tells of the new row; the table already shows it.
                 addingRow = true;
                 try {
@@ -458,15 +464,21 @@ namespace DevExpress.XtraGrid.Views.Base {
         }
 
         /// <summary>
-        /// The edit of a row ends when the focus leaves it: an edited row object is told so.
+        /// The edit of a row ends when the focus leaves it: each edited row object but the focused
+        /// one is told so.
         /// </summary>
-        void OnRowValidated(object sender, DataGridViewCellEventArgs e) {
-            if (refreshing || e.RowIndex >= rows.Count || !editedRows.Remove(rows[e.RowIndex]))
-                return;
-            newRow = null;
-            IEditableObject editable = rows[e.RowIndex] as IEditableObject;
-            if (editable != null)
-                editable.EndEdit();
+        void EndRowEdits() {
+            object focused = GetRow(focusedRowHandle);
+            foreach (object row in new List<object>(editedRows)) {
+                if (row == focused)
+                    continue;
+                editedRows.Remove(row);
+                if (row == newRow)
+                    newRow = null;
+                IEditableObject editable = row as IEditableObject;
+                if (editable != null)
+                    editable.EndEdit();
+            }
         }
 
         void OnCancelRowEdit(object sender, QuestionEventArgs e) {

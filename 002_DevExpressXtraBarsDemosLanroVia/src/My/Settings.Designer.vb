@@ -47,8 +47,7 @@ Namespace My
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("http://www.google.com/search?q=<KEYWORD>&num=<PAGESIZE>&hl=<LANGUAGE>&lr=&as_qdr=all&st"& _ 
-            "art=<STARTPOS>&sa=N"),  _
-         Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming)>  _
+            "art=<STARTPOS>&sa=N")>  _
         Public Property GoogleQuery() As String
             Get
                 Return CType(Me("GoogleQuery"),String)
@@ -61,8 +60,7 @@ Namespace My
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("http://search.live.com/results.aspx?q=<KEYWORD>&mkt=<LANGUAGE>&count=<PAGESIZE>&first="& _ 
-            "<STARTPOS>&FORM=LVCP"),  _
-         Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming)>  _
+            "<STARTPOS>&FORM=LVCP")>  _
         Public Property MSNQuery() As String
             Get
                 Return CType(Me("MSNQuery"),String)
@@ -77,8 +75,7 @@ Namespace My
          Global.System.Configuration.DefaultSettingValueAttribute("http://search.yahoo.com/search?p=<KEYWORD>&adult_done=http%3A%2F%2Fsearch.yahoo.com%2Fs"& _ 
             "earch&adult_cancel=http%3A%2F%2Fsearch.yahoo.com%2Fweb%2Fadvanced&_adv_prop=web&ei="& _ 
             "UTF-8&vst=0&vf=all&vm=i&fl=1&vl=<LANGUAGE>&n=<PAGESIZE>&pstart=1&fr=yfp-t-501&b=<S"& _ 
-            "TARTPOS>"),  _
-         Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming)>  _
+            "TARTPOS>")>  _
         Public Property YahooQuery() As String
             Get
                 Return CType(Me("YahooQuery"),String)
@@ -90,7 +87,6 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming),  _
          Global.System.Configuration.DefaultSettingValueAttribute("Black")>  _
         Public Property AppSkin() As String
             Get
@@ -103,7 +99,6 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming),  _
          Global.System.Configuration.DefaultSettingValueAttribute("")>  _
         Public Property LastKeys() As String
             Get
@@ -116,7 +111,6 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming),  _
          Global.System.Configuration.DefaultSettingValueAttribute("")>  _
         Public Property LastSites() As String
             Get
@@ -141,7 +135,6 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming),  _
          Global.System.Configuration.DefaultSettingValueAttribute("True")>  _
         Public Property GoogleSelected() As Boolean
             Get
@@ -154,7 +147,6 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming),  _
          Global.System.Configuration.DefaultSettingValueAttribute("False")>  _
         Public Property MSNSelected() As Boolean
             Get
@@ -167,7 +159,6 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming),  _
          Global.System.Configuration.DefaultSettingValueAttribute("False")>  _
         Public Property YahooSelected() As Boolean
             Get
@@ -180,7 +171,6 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming),  _
          Global.System.Configuration.DefaultSettingValueAttribute("False")>  _
         Public Property PRCheck() As Boolean
             Get
