@@ -396,20 +396,10 @@ namespace DevExpress.XtraGrid.Views.Base {
         }
 
         List<object> Sort(List<object> shown) {
-            if (sortInfo.Count == 0)
-                return shown;
-            List<KeyValuePair<int, object>> indexed = new List<KeyValuePair<int, object>>();
-            for (int i = 0; i < shown.Count; i++)
-                indexed.Add(new KeyValuePair<int, object>(i, shown[i]));
-            indexed.Sort((a, b) => {
-                foreach (GridColumnSortInfo info in sortInfo) {
-                    int order = Comparer.Default.Compare(info.Column.GetValue(a.Value), info.Column.GetValue(b.Value));
-                    if (order != 0)
-                        return info.SortOrder == ColumnSortOrder.Descending ? -order : order;
-                }
-                return a.Key.CompareTo(b.Key);
-            });
-            return indexed.ConvertAll(pair => pair.Value);
+            List<KeyValuePair<Func<object, object>, bool>> keys = new List<KeyValuePair<Func<object, object>, bool>>();
+            foreach (GridColumnSortInfo info in sortInfo)
+                keys.Add(new KeyValuePair<Func<object, object>, bool>(info.Column.GetValue, info.SortOrder == ColumnSortOrder.Descending));
+            return StableSort.By(shown, keys);
         }
 
         void UpdateFocusedRow() {

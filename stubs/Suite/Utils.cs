@@ -2,6 +2,8 @@
 // screens use: display formats, text locations, the image collection of a bar manager, and the
 // appearance and drawing cache handed to owner-drawn list items.
 using System;
+using System.Collections;
+using System.Collections.Generic;
 using System.ComponentModel;
 using System.Drawing;
 using System.IO;
@@ -13,6 +15,26 @@ namespace DevExpress.Data {
 }
 
 namespace DevExpress.Utils {
+    internal static class StableSort {
+        /// <summary>
+        /// Sorts by each key in turn (true: descending), keeping the order of equal items.
+        /// </summary>
+        internal static List<object> By(List<object> items, List<KeyValuePair<Func<object, object>, bool>> keys) {
+            List<KeyValuePair<int, object>> indexed = new List<KeyValuePair<int, object>>();
+            for (int i = 0; i < items.Count; i++)
+                indexed.Add(new KeyValuePair<int, object>(i, items[i]));
+            indexed.Sort((a, b) => {
+                foreach (KeyValuePair<Func<object, object>, bool> key in keys) {
+                    int order = Comparer.Default.Compare(key.Key(a.Value), key.Key(b.Value));
+                    if (order != 0)
+                        return key.Value ? -order : order;
+                }
+                return a.Key.CompareTo(b.Key);
+            });
+            return indexed.ConvertAll(pair => pair.Value);
+        }
+    }
+
     public enum FormatType { None, Numeric, DateTime, Custom }
     public enum Locations { Default, Left, Top, Right, Bottom }
 
@@ -75,7 +97,7 @@ namespace DevExpress.Utils {
             set { images.ImageSize = value; }
         }
 
-        public ImageList.ImageCollection Images { get { return images.Images; } }
+        internal ImageList.ImageCollection Images { get { return images.Images; } }
 
         public ImageCollectionStreamer ImageStream {
             get { return null; }

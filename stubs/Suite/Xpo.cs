@@ -258,8 +258,7 @@ namespace DevExpress.Xpo {
         [Browsable(false)]
         public int Oid { get; internal set; }
 
-        [Browsable(false)]
-        public Session Session { get { return session; } }
+        internal Session Session { get { return session; } }
 
         /// <summary>
         /// Stores this object and the objects of its association collections.
@@ -395,19 +394,8 @@ namespace DevExpress.Xpo {
         }
 
         List<object> Sort(List<object> list) {
-            // OrderBy keeps equal items in store order.
-            List<KeyValuePair<int, object>> indexed = new List<KeyValuePair<int, object>>();
-            for (int i = 0; i < list.Count; i++)
-                indexed.Add(new KeyValuePair<int, object>(i, list[i]));
-            indexed.Sort((a, b) => {
-                foreach (SortProperty sort in sorting) {
-                    int order = Comparer.Default.Compare(BinaryOperator.ReadPath(a.Value, sort.PropertyName), BinaryOperator.ReadPath(b.Value, sort.PropertyName));
-                    if (order != 0)
-                        return sort.Direction == SortingDirection.Descending ? -order : order;
-                }
-                return a.Key.CompareTo(b.Key);
-            });
-            return indexed.ConvertAll(pair => pair.Value);
+            return DevExpress.Utils.StableSort.By(list, new List<SortProperty>(sorting).ConvertAll(sort =>
+                new KeyValuePair<Func<object, object>, bool>(item => BinaryOperator.ReadPath(item, sort.PropertyName), sort.Direction == SortingDirection.Descending)));
         }
 
         public int Count { get { return Items.Count; } }
