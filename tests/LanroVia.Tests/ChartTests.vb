@@ -110,4 +110,33 @@ Public Class ChartTests
         Next
         Return result
     End Function
+
+    <Fact>
+    Public Sub StoredResultsAreReadByDateAndByEngine()
+        NewStore()
+        Dim project As SEOProject = ProjectWithHistory(True, True)
+        Dim newest As New SEOQueryResult
+        newest.Name = "www.seotools.example"
+        newest.Site = "http://www.seotools.example/"
+        newest.Engine = "google"
+        newest.Keyword = "seo tools"
+        newest.Position = 7
+        newest.CheckDate = Today.AddDays(-1)
+        project.Results.Add(newest)
+        project.Save()
+
+        Assert.Equal(2, project.GetLastPosition("www.seotools.example", "yahoo", "seo tools"))
+        Assert.Equal(7, project.GetLastPosition("www.seotools.example", "google", "seo tools"))
+        Assert.Equal(0, project.GetLastPosition("www.hostingplus.example", "google", "seo tools"))
+        Dim story = project.GetSiteStory("www.rankguide.example", "google", "seo tools", Today.AddDays(-12), Today)
+        Assert.Equal({6, 4}, story.Cast(Of SEOQueryResult).Select(Function(r) r.Position))
+
+        Dim collector As New SERPCollector
+        collector.refProject = project
+        collector.Keyword = "seo tools"
+        Assert.Equal(7, collector.GoogleGraphData.Rows.Count)
+        Assert.Equal(6, collector.YahooGraphData.Rows.Count)
+        Assert.Equal(0, collector.MSNGraphData.Rows.Count)
+        Assert.Equal("www.rankguide.example", collector.YahooGraphData.Rows(3)("Site"))
+    End Sub
 End Class
