@@ -92,7 +92,10 @@ Public Class ProjectWindowTests
 
             Raise(window.lbYahoo, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0))
             CType(FieldOf(window.PopupMenu1, "strip"), ContextMenuStrip).Items(0).PerformClick()
-            Assert.Equal("http://www.rankguide.example/", main.MdiChildren.OfType(Of frmAnaliseHTML).Single().SiteToCheck)
+            Dim analysis As frmAnaliseHTML = main.MdiChildren.OfType(Of frmAnaliseHTML).Single()
+            Assert.Equal("http://www.rankguide.example/", analysis.SiteToCheck)
+            ' The analysis reports to its window from its own thread: it ends before the window closes.
+            WaitFor(Function() CType(FieldOf(analysis, "stats"), PageAnaliser).wOP.status = OperationStatus.Readed)
 
             Dim google As SERPCollector = window.processes(0)
             Assert.Equal("Restart", google.ActionByStatus)

@@ -47,7 +47,8 @@ Public Class WebJobsTests
 
             f.txtURL.Text = "www.nowhere.example"
             f.SimpleButton1.PerformClick()
-            WaitFor(Function() f.SimpleButton1.Enabled)
+            WaitFor(Function() analiser.wOP.status = OperationStatus.Readed)
+            Assert.True(f.SimpleButton1.Enabled)
             Assert.Equal(100, f.pb1.Position)
         End Using
     End Sub
