@@ -278,6 +278,7 @@ namespace DevExpress.XtraGrid.Views.Base {
         readonly HashSet<object> editedRows = new HashSet<object>();
         object newRow;
         bool addingRow;
+        Point editedCell = new Point(-1, -1);
         List<object> rows = new List<object>();
         List<GridColumn> shownColumns = new List<GridColumn>();
         DataGridView table;
@@ -327,6 +328,8 @@ namespace DevExpress.XtraGrid.Views.Base {
             table.CancelRowEdit += OnCancelRowEdit;
             table.CurrentCellChanged += (sender, e) => UpdateFocusedRow();
             table.CellBeginEdit += OnCellBeginEdit;
+            table.CellBeginEdit += OnEditingCell;
+            table.CellEndEdit += (sender, e) => editedCell = new Point(-1, -1);
             table.CellContentClick += OnCellContentClick;
             table.CellPainting += OnCellPainting;
             OnColumnsChanged();
@@ -421,8 +424,11 @@ namespace DevExpress.XtraGrid.Views.Base {
                 e.Value = shownColumns[e.ColumnIndex].GetDisplayText(rows[e.RowIndex]);
         }
 
+        /// <summary>
+        /// The value the user typed into the cell being edited goes to the row object.
+        /// </summary>
         void OnCellValuePushed(object sender, DataGridViewCellValueEventArgs e) {
-            if (e.RowIndex >= rows.Count || e.ColumnIndex >= shownColumns.Count)
+            if (e.RowIndex >= rows.Count || e.ColumnIndex >= shownColumns.Count || editedCell != new Point(e.ColumnIndex, e.RowIndex))
                 return;
             GridColumn column = shownColumns[e.ColumnIndex];
             object row = rows[e.RowIndex];
@@ -487,6 +493,11 @@ namespace DevExpress.XtraGrid.Views.Base {
             CancelEventArgs args = new CancelEventArgs();
             handler(this, args);
             e.Cancel = args.Cancel;
+        }
+
+        void OnEditingCell(object sender, DataGridViewCellCancelEventArgs e) {
+            if (!e.Cancel)
+                editedCell = new Point(e.ColumnIndex, e.RowIndex);
         }
 
         void OnCellContentClick(object sender, DataGridViewCellEventArgs e) {

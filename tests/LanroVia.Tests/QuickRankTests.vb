@@ -5,6 +5,8 @@ Public Class QuickRankTests
     Public Sub QuickRankChecksItsInputRemembersItAndRanksEachSiteOnEachEngine()
         NewStore()
         UseWeb()
+        ' Mono's Reset empties the settings not read yet: one read loads them all.
+        Assert.NotEmpty(MySettings.Default.GoogleQuery)
         MySettings.Default.Reset()
         Using main As New frmMain, user As New User
             main.Show()
