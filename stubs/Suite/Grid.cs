@@ -311,7 +311,6 @@ namespace DevExpress.XtraGrid.Views.Base {
 
         internal List<GridColumn> ShownColumns { get { return shownColumns; } }
         internal List<object> ShownRows { get { return rows; } }
-        protected DataGridView Table { get { return table; } }
         protected abstract bool AllowNewRows { get; }
 
         public object GetRow(int rowHandle) {
@@ -328,7 +327,6 @@ namespace DevExpress.XtraGrid.Views.Base {
             table.CancelRowEdit += OnCancelRowEdit;
             table.CurrentCellChanged += (sender, e) => UpdateFocusedRow();
             table.CellBeginEdit += OnCellBeginEdit;
-            table.CellBeginEdit += OnEditingCell;
             table.CellEndEdit += (sender, e) => editedCell = new Point(-1, -1);
             table.CellContentClick += OnCellContentClick;
             table.CellPainting += OnCellPainting;
@@ -488,14 +486,11 @@ namespace DevExpress.XtraGrid.Views.Base {
 
         void OnCellBeginEdit(object sender, DataGridViewCellCancelEventArgs e) {
             CancelEventHandler handler = ShowingEditor;
-            if (handler == null)
-                return;
-            CancelEventArgs args = new CancelEventArgs();
-            handler(this, args);
-            e.Cancel = args.Cancel;
-        }
-
-        void OnEditingCell(object sender, DataGridViewCellCancelEventArgs e) {
+            if (handler != null) {
+                CancelEventArgs args = new CancelEventArgs();
+                handler(this, args);
+                e.Cancel = args.Cancel;
+            }
             if (!e.Cancel)
                 editedCell = new Point(e.ColumnIndex, e.RowIndex);
         }
