@@ -432,8 +432,7 @@ namespace DevExpress.XtraGrid.Views.Base {
             object row = rows[e.RowIndex];
             System.Reflection.MemberInfo member = (System.Reflection.MemberInfo)row.GetType().GetProperty(column.FieldName) ?? row.GetType().GetField(column.FieldName);
             if (member != null) {
-                Type type = member is System.Reflection.PropertyInfo ? ((System.Reflection.PropertyInfo)member).PropertyType : ((System.Reflection.FieldInfo)member).FieldType;
-                DevExpress.Xpo.Session.SetValue(member, row, e.Value == null ? null : Convert.ChangeType(e.Value, type));
+                DevExpress.Xpo.Session.SetValue(member, row, e.Value == null ? null : Convert.ChangeType(e.Value, DevExpress.Xpo.Session.MemberType(member)));
                 editedRows.Add(row);
             }
         }

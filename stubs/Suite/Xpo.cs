@@ -128,7 +128,7 @@ namespace DevExpress.Xpo {
                 || type == typeof(decimal) || typeof(XPObject).IsAssignableFrom(type);
         }
 
-        static Type MemberType(MemberInfo member) {
+        internal static Type MemberType(MemberInfo member) {
             FieldInfo field = member as FieldInfo;
             return field != null ? field.FieldType : ((PropertyInfo)member).PropertyType;
         }

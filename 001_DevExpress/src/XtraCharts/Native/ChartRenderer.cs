@@ -163,7 +163,7 @@ namespace DevExpress.XtraCharts.Native {
             graphics.TranslateTransform(at.X, at.Y);
             if (vertical)
                 graphics.RotateTransform(-90);
-            graphics.DrawString(title.Text, titleFont, Brushes.DimGray, -size.Width / 2, vertical ? 0 : 0);
+            graphics.DrawString(title.Text, titleFont, Brushes.DimGray, -size.Width / 2, 0);
             graphics.Restore(state);
         }
 
