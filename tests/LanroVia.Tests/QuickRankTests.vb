@@ -1,13 +1,10 @@
-Imports DevExpress.XtraBars.Demos.LanroVia.My
 
 Public Class QuickRankTests
     <Fact>
     Public Sub QuickRankChecksItsInputRemembersItAndRanksEachSiteOnEachEngine()
         NewStore()
         UseWeb()
-        ' Mono's Reset empties the settings not read yet: one read loads them all.
-        Assert.NotEmpty(MySettings.Default.GoogleQuery)
-        MySettings.Default.Reset()
+        NewUser()
         Using main As New frmMain, user As New User
             main.Show()
             user.OnForm(Of frmQuickRank)(
@@ -39,6 +36,7 @@ Public Class QuickRankTests
                          rows.Select(Function(r) r.name & "|" & r.selKeyword & "|" & r.result))
             Assert.Equal("en", rows(0).Language)
 
+            Restart()
             Dim remembered As String = Nothing
             user.OnForm(Of frmQuickRank)(Sub(q)
                                              remembered = q.txtSites.Text & "|" & q.txtKeys.Text & "|" & q.ck1.Checked & q.ck2.Checked & q.ck3.Checked & "|" & q.cbLang.SelectedItem.ToString()
@@ -46,6 +44,12 @@ Public Class QuickRankTests
                                          End Sub)
             main.mnuQuickRank.PerformClick()
             Assert.Equal("www.seotools.example" & vbCrLf & "www.hostingplus.example|seo tools,keyword density|TrueFalseTrue|English", remembered)
+            user.OnForm(Of frmConfigSearch)(Sub(f)
+                                                remembered = f.GoogleQuery.Text & "|" & f.MSNQuery.Text & "|" & f.YahooQuery.Text
+                                                f.SimpleButton2.PerformClick()
+                                            End Sub)
+            main.mnuSearchQueries.PerformClick()
+            Assert.Matches("^http://www.google.com/search.+\|http://search.live.com/.+\|http://search.yahoo.com/.+$", remembered)
         End Using
     End Sub
 End Class

@@ -86,6 +86,9 @@ Public Class SettingsTests
             user.OnFileDialog(file)
             main.mnuSaveDocumentAs.PerformClick()
             Assert.Equal("LanroVia - " & file, main.Text)
+            main.mnuNewDocument.PerformClick()
+            main.mnuCloseDocument.PerformClick()
+            Assert.Equal("LanroVia - " & file, main.Text)
 
             pad.RTBMain.AppendText("!")
             user.MessageAnswer = DialogResult.Cancel
@@ -95,6 +98,7 @@ Public Class SettingsTests
             user.MessageAnswer = DialogResult.No
             main.mnuCloseDocument.PerformClick()
             Assert.True(pad.IsDisposed)
+            Assert.Equal("LanroVia", main.Text)
 
             user.OnFileDialog(file)
             main.mnuOpenDocument.PerformClick()

@@ -2,6 +2,7 @@ Imports System.Net
 Imports System.Reflection
 Imports System.Threading
 Imports DevExpress.Xpo
+Imports DevExpress.XtraBars.Demos.LanroVia.My
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
@@ -26,6 +27,29 @@ Public Module TestSupport
         Utilities.Languages = SEOLanguage.LoadLanguages()
         Return path
     End Function
+
+    ''' <summary>
+    ''' Makes the user a new one: Mono keeps the settings in a folder named after the test assembly,
+    ''' which goes, and none has been read yet.
+    ''' </summary>
+    Public Sub NewUser()
+        Dim local As String = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)
+        If Directory.Exists(local) Then
+            For Each company As String In Directory.GetDirectories(local)
+                For Each folder As String In Directory.GetDirectories(company, GetType(TestSupport).Assembly.GetName().Name & "_*")
+                    Directory.Delete(folder, True)
+                Next
+            Next
+        End If
+        Restart()
+    End Sub
+
+    ''' <summary>
+    ''' The settings as the program reads them when it starts again.
+    ''' </summary>
+    Public Sub Restart()
+        MySettings.Default.PropertyValues.Clear()
+    End Sub
 
     ''' <summary>
     ''' Starts the web stand-in once and makes it the proxy of every request.
