@@ -137,7 +137,19 @@ namespace DevExpress.XtraEditors.Repository {
 }
 
 namespace DevExpress.XtraEditors {
+    /// <summary>
+    /// A form whose designer placed its controls for the suite's font, six by thirteen pixels a
+    /// character. One that its designer does not scale is scaled to the font it is shown in when it
+    /// loads, as the designer's scaled forms are.
+    /// </summary>
     public class XtraForm : Form {
+        protected override void OnLoad(EventArgs e) {
+            if (AutoScaleMode == AutoScaleMode.Inherit) {
+                AutoScaleMode = AutoScaleMode.Font;
+                AutoScaleDimensions = new SizeF(6F, 13F);
+            }
+            base.OnLoad(e);
+        }
     }
 
     public class SimpleButton : Button {
@@ -242,13 +254,19 @@ namespace DevExpress.XtraEditors {
     }
 
     /// <summary>
-    /// A date picker whose EditValue is Nothing until a date is set or picked; DateTime is then
-    /// DateTime.MinValue.
+    /// A date picker whose EditValue is Nothing, and which shows no date, until a date is set or
+    /// picked; DateTime is then DateTime.MinValue. A date picked from the calendar counts also when
+    /// it is the date the picker held.
     /// </summary>
     public class DateEdit : DateTimePicker {
         readonly RepositoryItemDateEdit properties = new RepositoryItemDateEdit();
         object editValue;
         bool setting;
+
+        public DateEdit() {
+            CustomFormat = " ";
+            Format = DateTimePickerFormat.Custom;
+        }
 
         public RepositoryItemDateEdit Properties { get { return properties; } }
 
@@ -256,6 +274,7 @@ namespace DevExpress.XtraEditors {
             get { return editValue; }
             set {
                 editValue = value;
+                Format = value is DateTime ? DateTimePickerFormat.Long : DateTimePickerFormat.Custom;
                 if (value is DateTime) {
                     DateTime date = (DateTime)value;
                     setting = true;
@@ -275,8 +294,14 @@ namespace DevExpress.XtraEditors {
 
         protected override void OnValueChanged(EventArgs eventargs) {
             if (!setting)
-                editValue = Value;
+                EditValue = Value;
             base.OnValueChanged(eventargs);
+        }
+
+        protected override void OnCloseUp(EventArgs eventargs) {
+            if (!(editValue is DateTime))
+                EditValue = Value;
+            base.OnCloseUp(eventargs);
         }
     }
 
@@ -340,6 +365,19 @@ namespace DevExpress.XtraEditors {
         public void EndInit() { }
 
         public new event ListBoxDrawItemEventHandler DrawItem;
+
+        /// <summary>
+        /// The list whose items are shown; they are read again each time it is given, also when it
+        /// is the list already shown.
+        /// </summary>
+        public new object DataSource {
+            get { return base.DataSource; }
+            set {
+                if (value == base.DataSource)
+                    base.DataSource = null;
+                base.DataSource = value;
+            }
+        }
 
         public string GetItemText(int index) {
             return index >= 0 && index < Items.Count ? GetItemText(Items[index]) : string.Empty;

@@ -55,6 +55,8 @@ namespace DevExpress.XtraGrid {
             table.SelectionMode = DataGridViewSelectionMode.FullRowSelect;
             table.MultiSelect = false;
             table.BackgroundColor = SystemColors.Window;
+            // The columns share the view's width in the proportions of their widths.
+            table.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill;
             table.MouseDown += (sender, e) => OnMouseDown(e);
             table.Click += (sender, e) => OnClick(e);
             table.DoubleClick += (sender, e) => OnDoubleClick(e);
@@ -354,7 +356,7 @@ namespace DevExpress.XtraGrid.Views.Base {
                     tableColumn.Name = column.Name;
                     tableColumn.SortMode = DataGridViewColumnSortMode.NotSortable;
                     if (column.Width > 0)
-                        tableColumn.Width = column.Width;
+                        tableColumn.FillWeight = column.Width;
                     table.Columns.Add(tableColumn);
                 }
                 table.ReadOnly = !optionsBehavior.Editable;
@@ -452,16 +454,17 @@ namespace DevExpress.XtraGrid.Views.Base {
                     addingRow = false;
                 }
                 rows.Add(newRow);
-                editedRows.Add(newRow);
             }
         }
 
         /// <summary>
         /// The edit of a row ends when the focus leaves it: each edited row object but the focused
-        /// one is told so.
+        /// one is told so, and a new row left untouched is dropped.
         /// </summary>
         void EndRowEdits() {
             object focused = GetRow(focusedRowHandle);
+            if (newRow != null && newRow != focused && !editedRows.Contains(newRow))
+                DropNewRow();
             foreach (object row in new List<object>(editedRows)) {
                 if (row == focused)
                     continue;
@@ -478,9 +481,14 @@ namespace DevExpress.XtraGrid.Views.Base {
             if (newRow == null)
                 return;
             editedRows.Remove(newRow);
-            GridControl.List.Remove(newRow);
-            rows.Remove(newRow);
+            DropNewRow();
+        }
+
+        void DropNewRow() {
+            object row = newRow;
             newRow = null;
+            rows.Remove(row);
+            GridControl.List.Remove(row);
         }
 
         void OnCellBeginEdit(object sender, DataGridViewCellCancelEventArgs e) {

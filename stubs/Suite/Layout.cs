@@ -1,6 +1,8 @@
 // Stand-in for the layout control of the DevExpress.XtraLayout namespace, a plain panel that keeps
 // the positions the designer gave its controls, with layout items that can hide the control they
-// hold; and for the tab control of the DevExpress.XtraTab namespace, on the Windows Forms one.
+// hold and show its caption; and for the tab control of the DevExpress.XtraTab namespace, on the
+// Windows Forms one.
+using System;
 using System.Collections;
 using System.ComponentModel;
 using System.Drawing;
@@ -29,9 +31,25 @@ namespace DevExpress.XtraLayout {
     public enum SizeConstraintsType { Default, Custom }
 
     public class LayoutControl : Panel, ISupportInitialize {
+        SizeF scale = new SizeF(1, 1);
+
         public LayoutControlGroup Root { get; set; }
         public void BeginInit() { }
         public void EndInit() { }
+
+        /// <summary>
+        /// The form scales the designer's positions to its font: the captions' sizes follow.
+        /// </summary>
+        protected override void ScaleControl(SizeF factor, BoundsSpecified specified) {
+            scale = new SizeF(scale.Width * factor.Width, scale.Height * factor.Height);
+            base.ScaleControl(factor, specified);
+        }
+
+        protected override void OnPaint(PaintEventArgs e) {
+            base.OnPaint(e);
+            if (Root != null)
+                Root.DrawCaptions(e.Graphics, Font, ForeColor, scale);
+        }
     }
 
     public abstract class BaseLayoutItem : Component, ISupportInitialize {
@@ -41,7 +59,7 @@ namespace DevExpress.XtraLayout {
         public Point Location { get; set; }
         public Size Size { get; set; }
         public Size TextSize { get; set; }
-        public bool TextVisible { get; set; }
+        public bool TextVisible { get; set; } = true;
         public Locations TextLocation { get; set; }
         public int TextToControlDistance { get; set; }
         public Size MaxSize { get; set; }
@@ -72,8 +90,28 @@ namespace DevExpress.XtraLayout {
         }
 
         void Apply() {
-            if (control != null)
+            if (control != null) {
                 control.Visible = visibility == LayoutVisibility.Always;
+                control.Parent?.Invalidate();
+            }
+        }
+
+        /// <summary>
+        /// Draws the caption of a shown control where the designer left room for it: above the
+        /// control where it stands that low in its item, else on its left, moved further left
+        /// where the font is wider than the room.
+        /// </summary>
+        internal void DrawCaption(Graphics graphics, Font font, Color color, SizeF scale) {
+            if (control == null || !control.Visible || !TextVisible)
+                return;
+            const int gap = 5;
+            Size text = TextRenderer.MeasureText(Text, font);
+            if (control.Top - Location.Y * scale.Height >= TextSize.Height * scale.Height) {
+                TextRenderer.DrawText(graphics, Text, font, new Point(control.Left, control.Top - gap - text.Height), color);
+            } else {
+                int width = Math.Max(text.Width, (int)(TextSize.Width * scale.Width));
+                TextRenderer.DrawText(graphics, Text, font, new Point(Math.Max(0, control.Left - gap - width), control.Top + (control.Height - text.Height) / 2), color);
+            }
         }
     }
 
@@ -93,6 +131,15 @@ namespace DevExpress.XtraLayout {
     public class LayoutControlGroup : BaseLayoutItem {
         readonly LayoutItemCollection items = new LayoutItemCollection();
         public LayoutItemCollection Items { get { return items; } }
+
+        internal void DrawCaptions(Graphics graphics, Font font, Color color, SizeF scale) {
+            foreach (BaseLayoutItem item in items) {
+                if (item is LayoutControlGroup)
+                    ((LayoutControlGroup)item).DrawCaptions(graphics, font, color, scale);
+                else if (item is LayoutControlItem)
+                    ((LayoutControlItem)item).DrawCaption(graphics, font, color, scale);
+            }
+        }
     }
 }
 

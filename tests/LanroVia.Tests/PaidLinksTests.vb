@@ -73,7 +73,9 @@ Public Class PaidLinksTests
             ClickRow(window.g1, 0)
             Assert.Equal("Blog", window.selLink.Name)
             Assert.Equal(Paid(30), window.tot.Text)
+            Dim shownDate As String = Nothing
             user.OnForm(Of addPayment)(Sub(a)
+                                           shownDate = a.paydate.Text
                                            a.txtprice.Text = "15"
                                            a.txtto.Text = "owner"
                                            a.expdate.DateTime = Today.AddDays(700)
@@ -82,6 +84,9 @@ Public Class PaidLinksTests
             window.SimpleButton3.PerformClick()
             Assert.Equal(Paid(45), window.tot.Text)
             Assert.Equal(Today.AddDays(700), window.selLink.ExpireDate)
+            ' The untouched payment date showed no date, and none is stored.
+            Assert.Equal("", shownDate.Trim())
+            Assert.Equal(Date.MinValue, New XPCollection(GetType(LinkPayment), Nothing).Cast(Of LinkPayment).Single(Function(p) p.Price = 15).PaymentDate)
 
             user.MessageAnswer = DialogResult.Yes
             ClickRow(window.GridPayments, 1)

@@ -21,6 +21,11 @@ Public Class SettingsTests
             Assert.Equal(35, f.GridView1.RowCount)
             Assert.Equal("Arabic", CType(f.GridView1.GetRow(0), SEOLanguage).LanguageName)
             Dim table As DataGridView = FieldOf(f.gLang, "table")
+            ' A new row left untouched adds no language.
+            table.CurrentCell = table(0, 35)
+            table.CurrentCell = table(0, 0)
+            Pump()
+            Assert.Equal(35, f.GridView1.RowCount)
             table.CurrentCell = table(0, 35)
             table.BeginEdit(True)
             table.EditingControl.Text = "Klingon"
@@ -30,6 +35,7 @@ Public Class SettingsTests
         End Using
         Session.DefaultSession = New Session(store)
         Assert.Equal("Klingon", SEOLanguage.GetByName("Klingon").LanguageName)
+        Assert.Equal(36, SEOLanguage.LoadLanguages().Count)
     End Sub
 
     <Fact>

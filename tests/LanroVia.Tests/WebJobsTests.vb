@@ -119,6 +119,11 @@ Public Class WebJobsTests
                          f.lbGoogle.Items.Cast(Of SiteInfo).Select(Function(s) s.SiteName))
             ' A thousand results take pages of a hundred: the second page was asked for, and was empty.
             Assert.Contains("start=100", CType(FieldOf(f, "tmp"), SERPCollector).wOP.proc.URL)
+
+            f.lblKey.Text = "web hosting"
+            f.Button1.PerformClick()
+            WaitFor(Function() user.Messages.Count = 2)
+            Assert.Equal("www.hostingplus.example", CType(f.lbGoogle.Items(0), SiteInfo).SiteName)
         End Using
     End Sub
 
