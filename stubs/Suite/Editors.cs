@@ -262,10 +262,12 @@ namespace DevExpress.XtraEditors {
         readonly RepositoryItemDateEdit properties = new RepositoryItemDateEdit();
         object editValue;
         bool setting;
+        bool droppedDown;
 
         public DateEdit() {
             CustomFormat = " ";
             Format = DateTimePickerFormat.Custom;
+            DropDown += (sender, e) => droppedDown = true;
         }
 
         public RepositoryItemDateEdit Properties { get { return properties; } }
@@ -298,10 +300,14 @@ namespace DevExpress.XtraEditors {
             base.OnValueChanged(eventargs);
         }
 
-        protected override void OnCloseUp(EventArgs eventargs) {
-            if (!(editValue is DateTime))
+        /// <summary>
+        /// Mono's picker raises no CloseUp: it takes the focus back when its calendar closes.
+        /// </summary>
+        protected override void OnGotFocus(EventArgs e) {
+            if (droppedDown && !(editValue is DateTime))
                 EditValue = Value;
-            base.OnCloseUp(eventargs);
+            droppedDown = false;
+            base.OnGotFocus(e);
         }
     }
 
