@@ -48,7 +48,7 @@ namespace DevExpress.XtraLayout {
         protected override void OnPaint(PaintEventArgs e) {
             base.OnPaint(e);
             if (Root != null)
-                Root.DrawCaptions(e.Graphics, Font, ForeColor, scale);
+                Root.DrawCaption(e.Graphics, Font, ForeColor, scale);
         }
     }
 
@@ -70,6 +70,9 @@ namespace DevExpress.XtraLayout {
         public virtual LayoutVisibility Visibility { get; set; }
         public void BeginInit() { }
         public void EndInit() { }
+
+        internal virtual void DrawCaption(Graphics graphics, Font font, Color color, SizeF scale) {
+        }
     }
 
     /// <summary>
@@ -101,7 +104,7 @@ namespace DevExpress.XtraLayout {
         /// control where it stands that low in its item, else on its left, moved further left
         /// where the font is wider than the room.
         /// </summary>
-        internal void DrawCaption(Graphics graphics, Font font, Color color, SizeF scale) {
+        internal override void DrawCaption(Graphics graphics, Font font, Color color, SizeF scale) {
             if (control == null || !control.Visible || !TextVisible)
                 return;
             const int gap = 5;
@@ -132,13 +135,9 @@ namespace DevExpress.XtraLayout {
         readonly LayoutItemCollection items = new LayoutItemCollection();
         public LayoutItemCollection Items { get { return items; } }
 
-        internal void DrawCaptions(Graphics graphics, Font font, Color color, SizeF scale) {
-            foreach (BaseLayoutItem item in items) {
-                if (item is LayoutControlGroup)
-                    ((LayoutControlGroup)item).DrawCaptions(graphics, font, color, scale);
-                else if (item is LayoutControlItem)
-                    ((LayoutControlItem)item).DrawCaption(graphics, font, color, scale);
-            }
+        internal override void DrawCaption(Graphics graphics, Font font, Color color, SizeF scale) {
+            foreach (BaseLayoutItem item in items)
+                item.DrawCaption(graphics, font, color, scale);
         }
     }
 }
