@@ -425,13 +425,16 @@ namespace DevExpress.XtraGrid.Views.Base {
         }
 
         /// <summary>
-        /// The value the user typed into the cell being edited goes to the row object.
+        /// The value the user typed into the cell being edited goes to the row object. A new row
+        /// counts as touched only when the value differs from the text its cell showed.
         /// </summary>
         void OnCellValuePushed(object sender, DataGridViewCellValueEventArgs e) {
             if (e.RowIndex >= rows.Count || e.ColumnIndex >= shownColumns.Count || editedCell != new Point(e.ColumnIndex, e.RowIndex))
                 return;
             GridColumn column = shownColumns[e.ColumnIndex];
             object row = rows[e.RowIndex];
+            if (row == newRow && Convert.ToString(e.Value) == column.GetDisplayText(row))
+                return;
             System.Reflection.MemberInfo member = (System.Reflection.MemberInfo)row.GetType().GetProperty(column.FieldName) ?? row.GetType().GetField(column.FieldName);
             if (member != null) {
                 DevExpress.Xpo.Session.SetValue(member, row, e.Value == null ? null : Convert.ChangeType(e.Value, DevExpress.Xpo.Session.MemberType(member)));

@@ -26,6 +26,13 @@ Public Class SettingsTests
             table.CurrentCell = table(0, 0)
             Pump()
             Assert.Equal(35, f.GridView1.RowCount)
+            ' So is one whose editor was opened and left without typing.
+            table.CurrentCell = table(0, 35)
+            table.BeginEdit(True)
+            table.EndEdit()
+            table.CurrentCell = table(0, 0)
+            Pump()
+            Assert.Equal(35, f.GridView1.RowCount)
             table.CurrentCell = table(0, 35)
             table.BeginEdit(True)
             table.EditingControl.Text = "Klingon"
