@@ -123,7 +123,8 @@ Public Class WebProcess
 
                 RaiseEvent ProgressChanged(Me)
 
-                Application.DoEvents()
+                ' No Application.DoEvents here: this is the worker thread, which has no window to
+                ' pump, and under Mono it would read the display beside the window thread.
                 ' Quando read ha restituito zero abbiamo concluso la lettura
             Loop Until iBytesRead = 0
             progressStatus = 100
