@@ -45,13 +45,12 @@ Public Class AddPaidLink
         lp.PaymentDate = paydate.DateTime
         lp.ExpireDate = expdate.DateTime
 
-        ' Checked first so that non-numeric text gets a message instead of a Double.Parse
-        ' exception.
+        ' Checked first so that non-numeric text gets a message instead of a CDbl exception.
         If Not IsNumeric(txtprice.Text) Then
             DevExpress.XtraEditors.XtraMessageBox.Show("Please select a numeric value for the paid amount", "ERROR!")
             Exit Sub
         End If
-        lp.Price = Double.Parse(txtprice.Text)
+        lp.Price = CDbl(txtprice.Text)
 
         If txtto.Text = "" Then
             DevExpress.XtraEditors.XtraMessageBox.Show("Please write who received the payment", "ERROR!")

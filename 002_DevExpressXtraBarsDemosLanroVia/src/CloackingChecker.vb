@@ -19,7 +19,7 @@ Public Class CloackingChecker
 
             objRequest = System.Net.WebRequest.Create(url)
             If userAgent <> "" Then
-                objRequest.Headers.Add("USER_AGENT", userAgent)
+                DirectCast(objRequest, System.Net.HttpWebRequest).UserAgent = userAgent
             End If
 
             objResponse = objRequest.GetResponse
@@ -29,6 +29,8 @@ Public Class CloackingChecker
             objReader = New IO.StreamReader(objStream, objEncoding)
 
             strRet = objReader.ReadToEnd
+            objReader.Close()
+            objResponse.Close()
 
             Return strRet
         Catch ex As Exception

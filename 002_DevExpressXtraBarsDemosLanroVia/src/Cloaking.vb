@@ -5,15 +5,17 @@ Public Class Cloaking
 
     Private Sub SimpleButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SimpleButton1.Click
         Me.LabelControl1.Text = "Please wait, retrieving webpage..."
+        Me.LabelControl1.Refresh()
         Dim cloak As CloackingChecker = New CloackingChecker
-        Dim diff As Integer = cloak.IsCloaking("http://" & Me.txtURL.Text.ToLower.Replace("http://", ""))
+        Dim url As String = RegularExpressions.Regex.Replace(Me.txtURL.Text, "http://", "", RegularExpressions.RegexOptions.IgnoreCase)
+        Dim diff As Integer = cloak.IsCloaking(If(url.ToLower.StartsWith("https://"), "", "http://") & url)
         If diff > 500 Then
             Me.MemoEdit1.Text = TextDiff(cloak.PageNormal, cloak.PageGoogle)
             DevExpress.XtraEditors.XtraMessageBox.Show("Possible Cloaking, the webpages differs of " & CStr(diff) & " Bytes")
         ElseIf diff = 0 Then
             Me.MemoEdit1.Text = "No differences, no cloacking detected."
             DevExpress.XtraEditors.XtraMessageBox.Show("No Cloaking")
-        ElseIf diff > 0 And diff < 500 Then
+        ElseIf diff > 0 And diff <= 500 Then
             Me.MemoEdit1.Text = TextDiff(cloak.PageNormal, cloak.PageGoogle)
             DevExpress.XtraEditors.XtraMessageBox.Show("The webpages differs of " & CStr(diff) & " Bytes" & vbCrLf & "I don't think it's cloacking but pages are a little bit different, give a look :)")
         Else

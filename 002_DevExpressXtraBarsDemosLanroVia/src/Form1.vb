@@ -99,8 +99,8 @@ Public Class Form1
 
             c.occurrencies = occur
             ' Each row uses the whole-text word count from above, and "/" gives a Double. Example:
-            ' 3 occurrences, _words 2, 150 words gives 3*2*100/150 = 4.
-            c.density = (occur * c._words * 100) / (words)
+            ' 3 occurrences, _words 2, 150 words gives 3*2*100/150 = 4. A text without words gives 0.
+            c.density = If(words = 0, 0, (occur * c._words * 100) / (words))
             gridKey.RefreshDataSource()
         Next
 
@@ -116,7 +116,7 @@ Public Class Form1
     End Sub
 
     Private Sub SimpleButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SimpleButton2.Click
-        MemoEdit2.Text = RemoveHtml("http://" & txtURL.Text.Replace("http://", ""))
+        MemoEdit2.Text = RemoveHtml(If(txtURL.Text.StartsWith("https://"), "", "http://") & txtURL.Text.Replace("http://", ""))
         Me.RecalcDensity()
 
     End Sub

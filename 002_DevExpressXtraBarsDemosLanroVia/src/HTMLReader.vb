@@ -193,12 +193,12 @@ Public Class HTMLReader
                 If l_sLink <> "" Then
                     If Left(l_sLink, 1) <> "#" Then
                         If Left(l_sLink, 1) = "/" Then
-                            l_sLink = wproc.URL + l_sLink
-                        ElseIf String.Compare(Left(l_sLink, 7), "http://", True) <> 0 Then
+                            l_sLink = New Uri(New Uri(wproc.URL), l_sLink).AbsoluteUri
+                        ElseIf String.Compare(Left(l_sLink, 7), "http://", True) <> 0 AndAlso String.Compare(Left(l_sLink, 8), "https://", True) <> 0 Then
                             If String.Compare(Left(l_sLink, 3), "www", True) = 0 Then
                                 l_sLink = "http://" & l_sLink
                             Else
-                                l_sLink = "http://" + l_sLink
+                                l_sLink = New Uri(New Uri(wproc.URL), l_sLink).AbsoluteUri
                             End If
                         End If
                     End If

@@ -57,7 +57,7 @@ Public Class PageAnaliser
         If startPos = -1 Then GetTAGContent = "" : Exit Function
 
         startPos = tmp.IndexOf(">", startPos) + 1
-        If startPos = -1 Then GetTAGContent = "" : Exit Function
+        If startPos = 0 Then GetTAGContent = "" : Exit Function
 
         EndPos = tmp.IndexOf(closetag, startPos)
         If EndPos = -1 Then GetTAGContent = "" : Exit Function
@@ -89,9 +89,9 @@ Public Class PageAnaliser
         PageTitle = GetTAGContent(tmp, "<title", "<")
         headData = GetTAGContent(tmp, "<head", "</head")
 
-        ' Takes the text between the first ">" after "keywords" in the head and the next "<".
-        headKeys = GetTAGContent(headData, "keywords", "<")
-        headDesc = GetTAGContent(headData, "description", "<")
+        ' Takes the content attribute of the head's keywords and description meta tags.
+        headKeys = System.Text.RegularExpressions.Regex.Match(headData, "<meta(?=[^>]*name\s*=\s*[""']?keywords)[^>]*content\s*=\s*[""']?([^""'>]*)").Groups(1).Value
+        headDesc = System.Text.RegularExpressions.Regex.Match(headData, "<meta(?=[^>]*name\s*=\s*[""']?description)[^>]*content\s*=\s*[""']?([^""'>]*)").Groups(1).Value
 
         'body
         startPos = tmp.IndexOf("<body")
@@ -99,7 +99,7 @@ Public Class PageAnaliser
         ' If body tags are missing or out of order, the whole page is counted.
         If startPos > -1 And EndPos > -1 And EndPos > startPos Then
             Dim startData As Integer = tmp.IndexOf(">", startPos)
-            tmp = tmp.Substring(startData + 1, EndPos - startData)
+            tmp = tmp.Substring(startData + 1, EndPos - startData - 1)
         End If
 
         rgx = System.Text.RegularExpressions.Regex.Replace(tmp, "<[^>]*>", "")
@@ -138,7 +138,7 @@ Public Class PageAnaliser
     End Sub
 
     Public Sub Run()
-        wOP.proc.URL = "http://" + SiteToCheck.Replace("http://", "")
+        wOP.proc.URL = If(SiteToCheck.StartsWith("https://"), "", "http://") + SiteToCheck.Replace("http://", "")
         ' Cleared so counts do not add up across runs.
         WordList.Clear()
         wOP.Start()

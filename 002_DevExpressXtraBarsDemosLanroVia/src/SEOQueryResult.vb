@@ -24,11 +24,11 @@ Public Class SEOQueryResult
     Public ReadOnly Property BaseURL() As String
         Get
             If Site.IndexOf("/") > -1 Then
-                Dim s As String = Me.Site.ToLower.Replace("http://", "")
+                Dim s As String = Me.Site.ToLower.Replace("http://", "").Replace("https://", "")
                 If s.IndexOf("/") = -1 Then Return s
                 Return (s.Substring(0, s.IndexOf("/")))
             Else
-                Return Me.Site.ToLower.Replace("http://", "")
+                Return Me.Site.ToLower.Replace("http://", "").Replace("https://", "")
             End If
         End Get
     End Property

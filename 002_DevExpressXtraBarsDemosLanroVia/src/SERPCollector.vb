@@ -273,6 +273,7 @@ Public Class SERPCollector
             End If
         End If
         Me.status = OperationStatus.Reading
+        Me.Completed = False
         ' Removes links from an earlier run so positions start at 1 again.
         Me.Links.Clear()
         Select Case Me.Engine.ToLower
@@ -283,6 +284,7 @@ Public Class SERPCollector
             Case "yahoo"
                 Me.PageSize = 100
         End Select
+        Me.queries = 1
         If Me.ResultLimit > Me.PageSize Then
             ' Rounds up: a ResultLimit of 250 with pages of 100 needs 3 requests.
             Me.queries = Me.ResultLimit \ Me.PageSize
@@ -296,8 +298,8 @@ Public Class SERPCollector
         Select Case Me.Engine.ToLower
             Case "google"
                 baseURL = My.Settings.GoogleQuery
-                ' Only spaces are encoded here: "+" for Google and Yahoo, "%20" for MSN.
-                baseURL = baseURL.Replace("<KEYWORD>", Me.Keyword.Replace(" ", "+"))
+                ' The keyword is percent-encoded; a space is "+" for Google and Yahoo, "%20" for MSN.
+                baseURL = baseURL.Replace("<KEYWORD>", Uri.EscapeDataString(Me.Keyword).Replace("%20", "+"))
                 baseURL = baseURL.Replace("<LANGUAGE>", Me.Language)
                 baseURL = baseURL.Replace("<PAGESIZE>", Me.PageSize.ToString)
                 ' Google takes a zero-based offset (0, 100, 200 for pages 1 to 3). The other
@@ -305,13 +307,13 @@ Public Class SERPCollector
                 baseURL = baseURL.Replace("<STARTPOS>", (Me.queriesDone * Me.PageSize).ToString)
             Case "msn"
                 baseURL = My.Settings.MSNQuery
-                baseURL = baseURL.Replace("<KEYWORD>", Me.Keyword.Replace(" ", "%20"))
+                baseURL = baseURL.Replace("<KEYWORD>", Uri.EscapeDataString(Me.Keyword))
                 baseURL = baseURL.Replace("<LANGUAGE>", Me.Language)
                 baseURL = baseURL.Replace("<PAGESIZE>", Me.PageSize.ToString)
                 baseURL = baseURL.Replace("<STARTPOS>", ((Me.queriesDone * Me.PageSize) + 1).ToString)
             Case "yahoo"
                 baseURL = My.Settings.YahooQuery
-                baseURL = baseURL.Replace("<KEYWORD>", Me.Keyword.Replace(" ", "+"))
+                baseURL = baseURL.Replace("<KEYWORD>", Uri.EscapeDataString(Me.Keyword).Replace("%20", "+"))
                 baseURL = baseURL.Replace("<LANGUAGE>", Me.Language)
                 baseURL = baseURL.Replace("<PAGESIZE>", Me.PageSize.ToString)
                 baseURL = baseURL.Replace("<STARTPOS>", ((Me.queriesDone * Me.PageSize) + 1).ToString)
@@ -351,9 +353,7 @@ Public Class SERPCollector
                     ' If the closing marker is missing, the negative length makes Substring throw,
                     ' and the Catch below turns that into ErrorReading.
                     Dim sLink As String = s.Substring(start, s.IndexOf(endToFind, start + 1) - start)
-                    ' Engine is compared here without ToLower, so only a lowercase Engine value
-                    ' reaches the tag stripping.
-                    Select Case Me.Engine
+                    Select Case Me.Engine.ToLower
                         Case "yahoo"
                             ' Formatting tags inside the captured text are removed so the URL
                             ' compares as plain text.
@@ -449,7 +449,7 @@ Public Class SERPCollector
 
                 Case "google"
                     baseURL = My.Settings.GoogleQuery
-                    baseURL = baseURL.Replace("<KEYWORD>", Me.Keyword.Replace(" ", "+"))
+                    baseURL = baseURL.Replace("<KEYWORD>", Uri.EscapeDataString(Me.Keyword).Replace("%20", "+"))
                     baseURL = baseURL.Replace("<LANGUAGE>", Me.Language)
                     baseURL = baseURL.Replace("<PAGESIZE>", Me.PageSize.ToString)
                     baseURL = baseURL.Replace("<STARTPOS>", (Me.queriesDone * Me.PageSize).ToString)
@@ -458,19 +458,21 @@ Public Class SERPCollector
                     Wait(300)
                 Case "msn"
                     baseURL = My.Settings.MSNQuery
-                    baseURL = baseURL.Replace("<KEYWORD>", Me.Keyword.Replace(" ", "%20"))
+                    baseURL = baseURL.Replace("<KEYWORD>", Uri.EscapeDataString(Me.Keyword))
                     baseURL = baseURL.Replace("<LANGUAGE>", Me.Language)
                     baseURL = baseURL.Replace("<PAGESIZE>", Me.PageSize.ToString)
                     baseURL = baseURL.Replace("<STARTPOS>", ((Me.queriesDone * Me.PageSize) + 1).ToString)
                     Wait(400)
                 Case "yahoo"
                     baseURL = My.Settings.YahooQuery
-                    baseURL = baseURL.Replace("<KEYWORD>", Me.Keyword.Replace(" ", "+"))
+                    baseURL = baseURL.Replace("<KEYWORD>", Uri.EscapeDataString(Me.Keyword).Replace("%20", "+"))
                     baseURL = baseURL.Replace("<LANGUAGE>", Me.Language)
                     baseURL = baseURL.Replace("<PAGESIZE>", Me.PageSize.ToString)
                     baseURL = baseURL.Replace("<STARTPOS>", ((Me.queriesDone * Me.PageSize) + 1).ToString)
                     Wait(2300)
             End Select
+            ' A stop during the pause ends the run before the next page is asked for.
+            If Me.status = OperationStatus.Canceled Then Exit Sub
             Me.wOP.proc.URL = baseURL
             Me.wOP.Start()
 

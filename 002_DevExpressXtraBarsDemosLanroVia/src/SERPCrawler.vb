@@ -49,7 +49,9 @@ Public Class SERPCrawler
 
             ControlPaint.DrawBorder3D(e.Graphics, e.Bounds)
             ' Shown numbers are one-based: index 0 appears as "1) ".
-            e.Cache.DrawString((e.Index + 1).ToString & ") " & l, New System.Drawing.Font(e.Appearance.Font.Name, e.Appearance.Font.Size, FontStyle.Bold), New System.Drawing.SolidBrush(System.Drawing.Color.Black), e.Bounds, e.Appearance.GetStringFormat())
+            Using bold As New System.Drawing.Font(e.Appearance.Font.Name, e.Appearance.Font.Size, FontStyle.Bold)
+                e.Cache.DrawString((e.Index + 1).ToString & ") " & l, bold, System.Drawing.Brushes.Black, e.Bounds, e.Appearance.GetStringFormat())
+            End Using
             e.Handled = True
         Else
             ' Even zero-based indexes get the grey brush, so shown rows 1, 3, 5 are grey and rows
@@ -59,7 +61,7 @@ Public Class SERPCrawler
             Else
                 e.Cache.FillRectangle(backBrush2, e.Bounds)
             End If
-            e.Cache.DrawString((e.Index + 1).ToString & ") " & l, e.Appearance.Font, New System.Drawing.SolidBrush(System.Drawing.Color.Black), e.Bounds, e.Appearance.GetStringFormat())
+            e.Cache.DrawString((e.Index + 1).ToString & ") " & l, e.Appearance.Font, System.Drawing.Brushes.Black, e.Bounds, e.Appearance.GetStringFormat())
             e.Handled = True
         End If
 

@@ -49,7 +49,7 @@ Public Class SiteInfo
         ' Takes the first character after the second colon if it is a digit, so "Rank_1:1:5" gives
         ' 5; anything else leaves 0.
         If sTemp.Length > 2 Then
-            If sTemp(2).Length > 1 Then
+            If sTemp(2).Length > 0 Then
                 If IsNumeric(sTemp(2).Substring(0, 1)) Then
                     PageRank = Convert.ToInt32(sTemp(2).Substring(0, 1))
                 End If

@@ -52,6 +52,8 @@ Public Class WebProcess
         ' Controllo per non accavallare le letture
         If Not bgWork.IsBusy Then
             progressStatus = 0
+            isCanceled = False
+            Status = WebProcessStatus.ReadingData
             bgWork.RunWorkerAsync()
         End If
     End Sub
@@ -148,10 +150,10 @@ Public Class WebProcess
         End Try
     End Sub
     Private Sub bgWork_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgWork.RunWorkerCompleted
-        If Not isCanceled Then
-            Me.Status = WebProcessStatus.DataReady
-        Else
+        If isCanceled Then
             Me.Status = WebProcessStatus.Canceled
+        ElseIf Me.Status <> WebProcessStatus.ErrorReading Then
+            Me.Status = WebProcessStatus.DataReady
         End If
         RaiseEvent DataReaded(Me)
     End Sub

@@ -10,13 +10,13 @@ Public Class addPayment
         Dim MyPayment As New LinkPayment
         MyPayment.PaymentDate = paydate.DateTime
         MyPayment.ExpireDate = expdate.DateTime
-        ' Checked before Double.Parse so non-numeric input shows a message instead of throwing.
+        ' Checked before CDbl so non-numeric input shows a message instead of throwing.
         If Not IsNumeric(txtprice.Text) Then
             DevExpress.XtraEditors.XtraMessageBox.Show("Please select a numeric value for the paid amount", "ERROR!")
             Exit Sub
         End If
 
-        MyPayment.Price = Double.Parse(txtprice.Text)
+        MyPayment.Price = CDbl(txtprice.Text)
 
         If txtto.Text = "" Then
             DevExpress.XtraEditors.XtraMessageBox.Show("Please write who received the payment", "ERROR!")

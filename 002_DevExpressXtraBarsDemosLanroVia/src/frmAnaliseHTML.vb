@@ -10,6 +10,7 @@ Public Class frmAnaliseHTML
             Me.Text = "Analisys for : " + SiteToCheck
             txtURL.Text = SiteToCheck
             stats.SiteToCheck = SiteToCheck
+            SimpleButton1.Enabled = False
             stats.Run()
         Else
             Me.Text = "Web Page Analisys"
@@ -67,7 +68,7 @@ Public Class frmAnaliseHTML
         ' Cleared so the next DocumentCompleted writes the summary once for this analysis.
         DocumentReady = False
 
-        wb1.Navigate("http://" + SiteToCheck.Replace("http://", ""))
+        wb1.Navigate(If(SiteToCheck.StartsWith("https://"), "", "http://") + SiteToCheck.Replace("http://", ""))
 
 
     End Sub
@@ -106,6 +107,7 @@ Public Class frmAnaliseHTML
                 End If
             End If
         Catch
+            pb1.Position = 100
             MessageBox.Show("Check provided url or wait until the process is finished")
         End Try
     End Sub

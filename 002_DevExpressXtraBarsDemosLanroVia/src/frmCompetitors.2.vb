@@ -71,9 +71,9 @@ Partial Public Class frmCompetitors
         End Get
         Set(ByVal Value As String)
             _sites = Value
-            ' Value must not be Nothing. Entries are split on CRLF and on "?". Blank entries are
-            ' skipped, and kept entries are not trimmed.
-            Dim SLCTOR() As String = Value.Replace(vbCrLf, "?").Split("?")
+            ' Value must not be Nothing. Entries are split on CRLF. Blank entries are skipped, and
+            ' kept entries are not trimmed.
+            Dim SLCTOR() As String = Value.Split(New String() {vbCrLf}, StringSplitOptions.None)
             URLS.Clear()
             Dim i As String
             For Each i In SLCTOR
@@ -90,7 +90,7 @@ Partial Public Class frmCompetitors
         Set(ByVal Value As String)
             _keywords = Value
             ' Same splitting rules as Sites. Value must not be Nothing.
-            Dim SLCTOR() As String = Value.Replace(vbCrLf, "?").Split("?")
+            Dim SLCTOR() As String = Value.Split(New String() {vbCrLf}, StringSplitOptions.None)
             KEYS.Clear()
             Dim i As String
             For Each i In SLCTOR
@@ -164,6 +164,7 @@ Partial Public Class frmCompetitors
 
         isSaved = True
         MessageBox.Show("Saved")
+        Return True
     End Function
     ' При зареждане на формата
     Private Sub frmCompetitors_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -424,6 +425,8 @@ Partial Public Class frmCompetitors
     ' Събитие при приключване на процес
     Public Sub DataReaded(ByVal sender As Object)
         Dim prc As SERPCollector = sender
+        ' Its results are new, so they are not saved yet.
+        isSaved = False
         ' When a collector finishes, the next pending one for the same engine is started, unless
         ' the collector runs alone or the user stopped the run.
         If Not prc.isSingleProcess And Not isStopped Then

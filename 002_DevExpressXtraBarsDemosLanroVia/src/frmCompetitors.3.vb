@@ -96,7 +96,7 @@ Partial Public Class frmCompetitors
             Dim si As SiteInfo = lbGoogle.SelectedItem
             Dim tmpURL As String = ""
             tmpURL = si.URL
-            Process.Start("http://" & tmpURL.Replace("http://", ""))
+            Process.Start(If(tmpURL.StartsWith("https://"), "", "http://") & tmpURL.Replace("http://", ""))
         End If
     End Sub
 
@@ -113,7 +113,9 @@ Partial Public Class frmCompetitors
             ' Indicate that the item is focused.
             e.Cache.FillRectangle(backBrush3, e.Bounds)
             ControlPaint.DrawBorder3D(e.Graphics, e.Bounds)
-            e.Cache.DrawString((e.Index + 1).ToString & ") " & Test, New Font(e.Appearance.Font.Name, e.Appearance.Font.Size, FontStyle.Bold), New SolidBrush(Color.Black), e.Bounds, e.Appearance.GetStringFormat)
+            Using bold As New Font(e.Appearance.Font.Name, e.Appearance.Font.Size, FontStyle.Bold)
+                e.Cache.DrawString((e.Index + 1).ToString & ") " & Test, bold, Brushes.Black, e.Bounds, e.Appearance.GetStringFormat)
+            End Using
             e.Handled = True
         Else
 
@@ -130,10 +132,12 @@ Partial Public Class frmCompetitors
                 ' Rows whose text contains the focused row's site, ignoring case, are drawn bold
                 ' red so the tracked site stands out among competitors.
                 If Test.ToLower.IndexOf(checksite.ToLower) > -1 Then
-                    e.Cache.DrawString((e.Index + 1).ToString & ") " & Test, New Font(e.Appearance.Font.Name, e.Appearance.Font.Size, FontStyle.Bold), New SolidBrush(Color.Red), e.Bounds, e.Appearance.GetStringFormat)
+                    Using bold As New Font(e.Appearance.Font.Name, e.Appearance.Font.Size, FontStyle.Bold)
+                        e.Cache.DrawString((e.Index + 1).ToString & ") " & Test, bold, Brushes.Red, e.Bounds, e.Appearance.GetStringFormat)
+                    End Using
                     e.Handled = True
                 Else
-                    e.Cache.DrawString((e.Index + 1).ToString & ") " & Test, e.Appearance.Font, New SolidBrush(Color.Black), e.Bounds, e.Appearance.GetStringFormat)
+                    e.Cache.DrawString((e.Index + 1).ToString & ") " & Test, e.Appearance.Font, Brushes.Black, e.Bounds, e.Appearance.GetStringFormat)
                     e.Handled = True
                 End If
             End If
@@ -174,7 +178,7 @@ Partial Public Class frmCompetitors
             Dim si As SiteInfo = lbMSN.SelectedItem
             Dim tmpURL As String = ""
             tmpURL = si.URL
-            Process.Start("http://" & tmpURL.Replace("http://", ""))
+            Process.Start(If(tmpURL.StartsWith("https://"), "", "http://") & tmpURL.Replace("http://", ""))
         End If
     End Sub
 
@@ -185,7 +189,9 @@ Partial Public Class frmCompetitors
             ' Indicate that the item is focused.
             e.Cache.FillRectangle(backBrush3, e.Bounds)
             ControlPaint.DrawBorder3D(e.Graphics, e.Bounds)
-            e.Cache.DrawString((e.Index + 1).ToString & ") " & Test, New Font(e.Appearance.Font.Name, e.Appearance.Font.Size, FontStyle.Bold), New SolidBrush(Color.Black), e.Bounds, e.Appearance.GetStringFormat)
+            Using bold As New Font(e.Appearance.Font.Name, e.Appearance.Font.Size, FontStyle.Bold)
+                e.Cache.DrawString((e.Index + 1).ToString & ") " & Test, bold, Brushes.Black, e.Bounds, e.Appearance.GetStringFormat)
+            End Using
             e.Handled = True
         Else
 
@@ -197,10 +203,12 @@ Partial Public Class frmCompetitors
             If Not SelSERP Is Nothing Then
                 Dim checksite As String = SelSERP.SiteToCheck
                 If Test.ToLower.IndexOf(checksite.ToLower) > -1 Then
-                    e.Cache.DrawString((e.Index + 1).ToString & ") " & Test, New Font(e.Appearance.Font.Name, e.Appearance.Font.Size, FontStyle.Bold), New SolidBrush(Color.Red), e.Bounds, e.Appearance.GetStringFormat)
+                    Using bold As New Font(e.Appearance.Font.Name, e.Appearance.Font.Size, FontStyle.Bold)
+                        e.Cache.DrawString((e.Index + 1).ToString & ") " & Test, bold, Brushes.Red, e.Bounds, e.Appearance.GetStringFormat)
+                    End Using
                     e.Handled = True
                 Else
-                    e.Cache.DrawString((e.Index + 1).ToString & ") " & Test, e.Appearance.Font, New SolidBrush(Color.Black), e.Bounds, e.Appearance.GetStringFormat)
+                    e.Cache.DrawString((e.Index + 1).ToString & ") " & Test, e.Appearance.Font, Brushes.Black, e.Bounds, e.Appearance.GetStringFormat)
                     e.Handled = True
                 End If
             End If
@@ -236,7 +244,7 @@ Partial Public Class frmCompetitors
             Dim si As SiteInfo = lbYahoo.SelectedItem
             Dim tmpURL As String = ""
             tmpURL = si.URL
-            Process.Start("http://" & tmpURL.Replace("http://", ""))
+            Process.Start(If(tmpURL.StartsWith("https://"), "", "http://") & tmpURL.Replace("http://", ""))
         End If
     End Sub
 
@@ -247,7 +255,9 @@ Partial Public Class frmCompetitors
             ' Indicate that the item is focused.
             e.Cache.FillRectangle(backBrush3, e.Bounds)
             ControlPaint.DrawBorder3D(e.Graphics, e.Bounds)
-            e.Cache.DrawString((e.Index + 1).ToString & ") " & Test, New Font(e.Appearance.Font.Name, e.Appearance.Font.Size, FontStyle.Bold), New SolidBrush(Color.Black), e.Bounds, e.Appearance.GetStringFormat)
+            Using bold As New Font(e.Appearance.Font.Name, e.Appearance.Font.Size, FontStyle.Bold)
+                e.Cache.DrawString((e.Index + 1).ToString & ") " & Test, bold, Brushes.Black, e.Bounds, e.Appearance.GetStringFormat)
+            End Using
             e.Handled = True
         Else
 
@@ -259,10 +269,12 @@ Partial Public Class frmCompetitors
             If Not SelSERP Is Nothing Then
                 Dim checksite As String = SelSERP.SiteToCheck
                 If Test.ToLower.IndexOf(checksite.ToLower) > -1 Then
-                    e.Cache.DrawString((e.Index + 1).ToString & ") " & Test, New Font(e.Appearance.Font.Name, e.Appearance.Font.Size, FontStyle.Bold), New SolidBrush(Color.Red), e.Bounds, e.Appearance.GetStringFormat)
+                    Using bold As New Font(e.Appearance.Font.Name, e.Appearance.Font.Size, FontStyle.Bold)
+                        e.Cache.DrawString((e.Index + 1).ToString & ") " & Test, bold, Brushes.Red, e.Bounds, e.Appearance.GetStringFormat)
+                    End Using
                     e.Handled = True
                 Else
-                    e.Cache.DrawString((e.Index + 1).ToString & ") " & Test, e.Appearance.Font, New SolidBrush(Color.Black), e.Bounds, e.Appearance.GetStringFormat)
+                    e.Cache.DrawString((e.Index + 1).ToString & ") " & Test, e.Appearance.Font, Brushes.Black, e.Bounds, e.Appearance.GetStringFormat)
                     e.Handled = True
                 End If
             End If
@@ -314,6 +326,8 @@ Partial Public Class frmCompetitors
     Private Sub GridView1_FocusedRowChanged(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Base.FocusedRowChangedEventArgs) Handles GridView1.FocusedRowChanged
         Dim sr As SERPCollector = GridView1.GetRow(GridView1.FocusedRowHandle)
         SelSERP = GridView1.GetRow(GridView1.FocusedRowHandle)
+        ' With no focused row there is nothing to show.
+        If sr Is Nothing Then Exit Sub
         Dim tmpkey As String = sr.Keyword
         Dim googledone As Boolean = False
         Dim yahoodone As Boolean = False

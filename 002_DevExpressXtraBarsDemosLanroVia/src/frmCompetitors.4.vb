@@ -69,10 +69,13 @@ Partial Public Class frmCompetitors
                     rptChild.YahooCh.SeriesTemplate.ValueDataMembers.AddRange(New String() {"Position"})
                 End If
 
-                rptChild.ExportToPdf("c:\keywords\" & s.Keyword & ".pdf")
+                IO.Directory.CreateDirectory("c:\keywords")
+                rptChild.ExportToPdf("c:\keywords\" & String.Join("_", s.Keyword.Split(IO.Path.GetInvalidFileNameChars())) & ".pdf")
+                rptChild.Dispose()
 
             End If
         Next
+        rp.Dispose()
 
     End Sub
 

@@ -51,6 +51,7 @@ Public Class frmLoadLinks
         If Not f.result Is Nothing Then
             LoadSites()
         End If
+        f.Dispose()
     End Sub
 
     Private Sub lbProj_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbProj.DoubleClick

@@ -26,6 +26,7 @@ Public Class frmManageLinks
             theSite.Save()
             fulltot.Text = "Total paid :  " & LinksTotal().ToString("C")
         End If
+        frm.Dispose()
     End Sub
 
     Private Sub g1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles g1.Click
@@ -60,7 +61,9 @@ Public Class frmManageLinks
                 selLink.Payments.Add(frm.thePayment)
                 selLink.Save()
                 tot.Text = "Total paid :  " & selLink.TotalPaid.ToString("C")
+                fulltot.Text = "Total paid :  " & LinksTotal().ToString("C")
             End If
+            frm.Dispose()
         End If
     End Sub
     ''' <summary>
@@ -96,6 +99,9 @@ Public Class frmManageLinks
             If XtraMessageBox.Show("Are you sure you want to delete this payment?", "ATTENTION", MessageBoxButtons.YesNo) = Windows.Forms.DialogResult.Yes Then
                 selLink.Payments.Remove(selPay)
                 selLink.Save()
+                selPay = Nothing
+                tot.Text = "Total paid :  " & selLink.TotalPaid.ToString("C")
+                fulltot.Text = "Total paid :  " & LinksTotal().ToString("C")
             End If
         End If
     End Sub
@@ -109,8 +115,10 @@ Public Class frmManageLinks
                 theSite.Save()
                 fulltot.Text = "Total paid :  " & LinksTotal().ToString("C")
                 ' The payments grid was bound to the removed link's Payments, so it is unbound
-                ' here.
+                ' here, and no link is selected any more.
                 GridPayments.DataSource = Nothing
+                selLink = Nothing
+                selPay = Nothing
             End If
         End If
     End Sub

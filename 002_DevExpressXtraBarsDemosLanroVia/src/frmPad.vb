@@ -98,12 +98,12 @@ Public Class frmPad
 
     ' Asks whether to save the changes
     Private Function SaveQuestion() As Boolean
-        ' Returns False only for Cancel. Yes returns True even if the Save As dialog is then
-        ' cancelled, so the close goes ahead.
+        ' Returns False for Cancel, and for Yes when the Save As dialog is then cancelled.
         If Modified Then
             Select Case DevExpress.XtraEditors.XtraMessageBox.Show("Do you want to save the changes you made to " & DocName & "?", "SimplePad Question", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
                 Case DialogResult.Yes
                     SaveAs()
+                    Return Not Modified
                 Case DialogResult.No
                 Case DialogResult.Cancel
                     Return False
@@ -114,7 +114,7 @@ Public Class frmPad
 
     ' check whether document was modified before closing it
     Private Sub frmPad_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
-        ' Closing stops only when the user picks Cancel.
+        ' Closing stops when the user picks Cancel, or Yes and then cancels the Save As dialog.
         e.Cancel = Not SaveQuestion()
     End Sub
 

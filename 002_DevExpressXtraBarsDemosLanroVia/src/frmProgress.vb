@@ -8,10 +8,9 @@ Public Class frmProgress
         End Get
         Set(ByVal Value As String)
             _sites = Value
-            ' Only CRLF separates entries, and a "?" inside a line splits it too; blank lines are
-            ' dropped and entries are kept untrimmed. Example: "a.com" CRLF CRLF "b.com" gives two
-            ' URLs.
-            Dim listSites() As String = Value.Replace(vbCrLf, "?").Split("?"c)
+            ' Only CRLF separates entries; blank lines are dropped and entries are kept untrimmed.
+            ' Example: "a.com" CRLF CRLF "b.com" gives two URLs.
+            Dim listSites() As String = Value.Split(New String() {vbCrLf}, StringSplitOptions.None)
             URLS.Clear()
             For Each ki As String In listSites
                 If ki.Trim <> "" Then
@@ -27,7 +26,7 @@ Public Class frmProgress
         Set(ByVal Value As String)
             _keywords = Value
             ' Same splitting as Sites; setting the property again replaces the whole list.
-            Dim listKeywords() As String = Value.Replace(vbCrLf, "?").Split("?"c)
+            Dim listKeywords() As String = Value.Split(New String() {vbCrLf}, StringSplitOptions.None)
             KEYS.Clear()
             For Each ki As String In listKeywords
                 If ki.Trim <> "" Then

@@ -381,6 +381,9 @@ namespace DevExpress.XtraEditors {
             set {
                 if (value == base.DataSource)
                     base.DataSource = null;
+                // A list that changed since it was last shown, emptied perhaps, is counted again.
+                if (value is IList && BindingContext != null)
+                    ((CurrencyManager)BindingContext[value]).Refresh();
                 base.DataSource = value;
             }
         }

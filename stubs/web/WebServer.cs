@@ -93,8 +93,7 @@ namespace WebStandIn {
             if (host == "toolbarqueries.google.com" && path == "/search")
                 return Response.Text(corpus.PageRank(query["q"]));
             string agent;
-            if (!headers.TryGetValue("USER_AGENT", out agent))
-                headers.TryGetValue("User-Agent", out agent);
+            headers.TryGetValue("User-Agent", out agent);
             bool googlebot = agent != null && agent.IndexOf("Googlebot", StringComparison.OrdinalIgnoreCase) >= 0;
             if (!corpus.HasHost(host))
                 return null;

@@ -17,7 +17,7 @@ Public Class ChartTests
             For i As Integer = 0 To 2
                 Dim result As New SEOQueryResult
                 result.Name = pair.Key.Split("|"c)(0)
-                result.Site = "http://" & result.Name & "/"
+                result.Site = If(result.Name = "www.rankguide.example", "https://", "http://") & result.Name & "/"
                 result.Engine = pair.Key.Split("|"c)(1)
                 result.Keyword = "seo tools"
                 result.Position = pair.Value(i)

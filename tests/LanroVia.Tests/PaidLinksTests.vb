@@ -76,7 +76,7 @@ Public Class PaidLinksTests
             Dim shownDate As String = Nothing
             user.OnForm(Of addPayment)(Sub(a)
                                            shownDate = a.paydate.Text
-                                           a.txtprice.Text = "15"
+                                           a.txtprice.Text = 15.ToString("C")
                                            a.txtto.Text = "owner"
                                            a.expdate.DateTime = Today.AddDays(700)
                                            a.SimpleButton1.PerformClick()
@@ -98,6 +98,10 @@ Public Class PaidLinksTests
             window.SimpleButton2.PerformClick()
             Assert.Equal(Paid(30), window.fulltot.Text)
             Assert.Equal(1, New XPCollection(GetType(LinkPayment), Nothing).Count)
+            ' The deleted link is no longer selected for a payment.
+            user.OnForm(Of addPayment)(Sub(a) a.Close())
+            window.SimpleButton3.PerformClick()
+            Assert.Equal("Select a link to add a payment", user.Messages.Last())
         End Using
     End Sub
 

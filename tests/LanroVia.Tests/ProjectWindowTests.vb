@@ -55,6 +55,13 @@ Public Class ProjectWindowTests
             window = Open(main, user, "Ranks")
             Assert.Equal("www.rankguide.example|google|keyword density|3>3|0", Summary(window)(6))
             Assert.Equal("www.hostingplus.example|google|seo tools|0>0|0", Summary(window)(8))
+
+            ' A collector run again after a save leaves results that are not saved.
+            main.mnuSaveResults.PerformClick()
+            Dim again As SERPCollector = window.processes(0)
+            Raise(FieldOf(window.g1, "table"), "OnCellContentClick", New DataGridViewCellEventArgs(7, 0))
+            WaitFor(Function() again.status = OperationStatus.Readed)
+            Assert.False(window.CanClose)
         End Using
     End Sub
 

@@ -52,4 +52,24 @@ Public Class QuickRankTests
             Assert.Matches("^http://www.google.com/search.+\|http://search.live.com/.+\|http://search.yahoo.com/.+$", remembered)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub ACollectorStoppedBetweenPagesAsksForNoMoreAndReadsAgainWhenRestarted()
+        NewStore()
+        UseWeb()
+        Dim collector As New SERPCollector With {.Engine = "google", .Keyword = "seo tools", .SiteToCheck = "www.nowhere.example", .ResultLimit = 300, .ExitWhenFound = False}
+        Dim stopping As Boolean = True
+        ' The user stops the run in the pause before the second page.
+        AddHandler collector.ProgressChanged, Sub(s) If stopping Then collector.StopProcess()
+        collector.Start()
+        WaitFor(Function() collector.status = OperationStatus.Canceled)
+        Pump(1500)
+        Assert.Equal(OperationStatus.Canceled, collector.status)
+        Assert.Contains("start=0&", collector.wOP.proc.URL)
+
+        stopping = False
+        collector.StartSingle()
+        WaitFor(Function() collector.Completed)
+        Assert.Equal(OperationStatus.Readed, collector.wOP.status)
+    End Sub
 End Class

@@ -108,6 +108,10 @@ Public Class SettingsTests
             main.mnuCloseDocument.PerformClick()
             Assert.Equal("Do you want to save the changes you made to " & file & "?", user.Messages.Single())
             Assert.False(pad.IsDisposed)
+            user.MessageAnswer = DialogResult.Yes
+            user.CancelFileDialog()
+            main.mnuCloseDocument.PerformClick()
+            Assert.False(pad.IsDisposed)
             user.MessageAnswer = DialogResult.No
             main.mnuCloseDocument.PerformClick()
             Assert.True(pad.IsDisposed)

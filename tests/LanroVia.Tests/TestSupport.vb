@@ -58,11 +58,23 @@ Public Module TestSupport
         If server Is Nothing Then
             server = New WebStandIn.WebServer(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "sites"), 0)
             server.Start()
+            WebRequest.RegisterPrefix("https://", New PlainForSecure)
         End If
         WebRequest.DefaultWebProxy = New WebProxy("127.0.0.1", server.Port)
         ' As the program's App.config does: responses left open keep their connection under Mono.
         ServicePointManager.DefaultConnectionLimit = 1000
     End Sub
+
+    ''' <summary>
+    ''' The web stand-in serves plain HTTP only: a secure address is asked for over HTTP.
+    ''' </summary>
+    Private Class PlainForSecure
+        Implements IWebRequestCreate
+
+        Public Function Create(ByVal uri As Uri) As WebRequest Implements IWebRequestCreate.Create
+            Return WebRequest.Create("http://" & uri.Authority & uri.PathAndQuery)
+        End Function
+    End Class
 
     ''' <summary>
     ''' Processes window messages until the condition holds; fails after the timeout.
@@ -142,6 +154,15 @@ Public Module TestSupport
                             CType(FieldOf(dialog, "fileNameComboBox"), ComboBox).Text = path
                             CType(FieldOf(dialog, "openSaveButton"), Button).PerformClick()
                         End Sub))
+            Return Me
+        End Function
+
+        ''' <summary>
+        ''' Cancels the next file dialog.
+        ''' </summary>
+        Public Function CancelFileDialog() As User
+            answers.Add(New KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form))(
+                        Function(f) f.GetType().Name = "DialogForm", Sub(f) f.DialogResult = DialogResult.Cancel))
             Return Me
         End Function
 

@@ -27,6 +27,11 @@ Public Class WebJobsTests
             Assert.Contains("Keyword density checker", f.MemoEdit2.Text)
             Assert.DoesNotContain("<p>", f.MemoEdit2.Text)
             Assert.True(CType(f.GridView1.GetRow(1), CKeyword).occurrencies > 3)
+
+            f.SimpleButton1.PerformClick()
+            f.txtURL.Text = "https://www.seotools.example/density.html"
+            KeyUp(f.txtURL, Keys.Enter)
+            Assert.Contains("Keyword density checker", f.MemoEdit2.Text)
         End Using
     End Sub
 
@@ -44,12 +49,19 @@ Public Class WebJobsTests
             Assert.Equal(words.OrderByDescending(Function(w) w.Count).Select(Function(w) w.Count), words.Select(Function(w) w.Count))
             Dim analiser As PageAnaliser = FieldOf(f, "stats")
             Assert.Equal("keyword density checker", analiser.PageTitle)
+            Assert.Equal("keyword density, seo tools", analiser.headKeys)
+            Assert.Equal("count how often each keyword appears in a text", analiser.headDesc)
+
+            f.txtURL.Text = "https://www.seotools.example/"
+            f.SimpleButton1.PerformClick()
+            WaitFor(Function() Not analiser.wOP.proc.bgWork.IsBusy AndAlso f.SimpleButton1.Enabled)
+            Assert.Equal(OperationStatus.Readed, analiser.wOP.status)
+            Assert.Equal("seo tools - free search engine optimization tools", analiser.PageTitle)
 
             f.txtURL.Text = "www.nowhere.example"
             f.SimpleButton1.PerformClick()
-            WaitFor(Function() analiser.wOP.status = OperationStatus.Readed)
-            Assert.True(f.SimpleButton1.Enabled)
-            Assert.Equal(100, f.pb1.Position)
+            WaitFor(Function() Not analiser.wOP.proc.bgWork.IsBusy AndAlso f.SimpleButton1.Enabled)
+            Assert.Equal(OperationStatus.ErrorReading, analiser.wOP.status)
         End Using
     End Sub
 
@@ -59,10 +71,10 @@ Public Class WebJobsTests
         UseWeb()
         Using f As New Cloaking, user As New User
             f.Show()
-            For Each site As String In {"www.seotools.example", "www.cloaked.example/offers.html", "www.cloaked.example", "www.nowhere.example"}
+            For Each site As String In {"www.seotools.example", "https://www.cloaked.example/Offers.html", "www.cloaked.example", "www.nowhere.example"}
                 f.txtURL.Text = site
                 f.SimpleButton1.PerformClick()
-                If site = "www.cloaked.example/offers.html" Then Assert.StartsWith("Paris, Vienna and Prague.</p>", f.MemoEdit1.Text)
+                If site.EndsWith("Offers.html") Then Assert.StartsWith("Paris, Vienna and Prague.</p>", f.MemoEdit1.Text)
                 If site = "www.cloaked.example" Then Assert.Contains("seo tools seo tools", f.MemoEdit1.Text)
             Next
             Assert.Equal("Error reading the web page, please check the URL and ensure that the website is running.", f.MemoEdit1.Text)
@@ -85,6 +97,11 @@ Public Class WebJobsTests
         Assert.EndsWith("</body>", reader.BODY)
         Assert.Equal({"http://www.seotools.example/density.html", "http://www.seotools.example/rank.html", "http://www.rankguide.example/"}, reader.LINKS.Cast(Of String)())
         Assert.Equal(3, reader.GetTagsByName("li", reader.BODY).Count)
+
+        Dim page As New HTMLReader
+        page.Start("http://www.seotools.example/density.html")
+        WaitFor(Function() page.isReaded)
+        Assert.Equal({"http://www.seotools.example/", "http://www.seotools.example/index.html", "https://www.seoblog.example/"}, page.LINKS.Cast(Of String)())
     End Sub
 
     <Fact>
@@ -124,6 +141,11 @@ Public Class WebJobsTests
             f.Button1.PerformClick()
             WaitFor(Function() user.Messages.Count = 2)
             Assert.Equal("www.hostingplus.example", CType(f.lbGoogle.Items(0), SiteInfo).SiteName)
+
+            f.lblKey.Text = "q&a"
+            f.Button1.PerformClick()
+            WaitFor(Function() user.Messages.Count = 3)
+            Assert.Contains("q=q%26a&", CType(FieldOf(f, "tmp"), SERPCollector).wOP.proc.URL)
         End Using
     End Sub
 
