@@ -471,8 +471,13 @@ Public Class SERPCollector
                     baseURL = baseURL.Replace("<STARTPOS>", ((Me.queriesDone * Me.PageSize) + 1).ToString)
                     Wait(2300)
             End Select
-            ' A stop during the pause ends the run before the next page is asked for.
-            If Me.status = OperationStatus.Canceled Then Exit Sub
+            ' A stop during the pause ends the run before the next page is asked for; the run
+            ' still reports its end, so the next collector can start.
+            If Me.status = OperationStatus.Canceled Then
+                Me.Completed = True
+                RaiseEvent DataReaded(Me)
+                Exit Sub
+            End If
             Me.wOP.proc.URL = baseURL
             Me.wOP.Start()
 

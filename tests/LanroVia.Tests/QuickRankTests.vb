@@ -65,6 +65,7 @@ Public Class QuickRankTests
         WaitFor(Function() collector.status = OperationStatus.Canceled)
         Pump(1500)
         Assert.Equal(OperationStatus.Canceled, collector.status)
+        Assert.True(collector.Completed)
         Assert.Contains("start=0&", collector.wOP.proc.URL)
 
         stopping = False
