@@ -43,9 +43,9 @@ Public Class PageAnaliser
 
     ''' <summary>
     ''' Returns the text between the first "&gt;" after tag and the next closetag, or "" if either
-    ''' is missing. Only tag is lowercased, so tmp and closetag should already be lower case.
+    ''' is missing. Only tag is lowercased, so html and closetag should already be lower case.
     ''' </summary>
-    Private Function GetTAGContent(ByVal tmp As String, ByVal tag As String, ByVal closetag As String) As String
+    Private Function GetTAGContent(ByVal html As String, ByVal tag As String, ByVal closetag As String) As String
         Dim startPos As Integer
         Dim EndPos As Integer
         Dim tmpWork As String
@@ -53,17 +53,17 @@ Public Class PageAnaliser
         GetTAGContent = ""
 
         tmpWork = ""
-        startPos = tmp.IndexOf(tag.ToLower)
+        startPos = html.IndexOf(tag.ToLower)
         If startPos = -1 Then GetTAGContent = "" : Exit Function
 
-        startPos = tmp.IndexOf(">", startPos) + 1
+        startPos = html.IndexOf(">", startPos) + 1
         If startPos = 0 Then GetTAGContent = "" : Exit Function
 
-        EndPos = tmp.IndexOf(closetag, startPos)
+        EndPos = html.IndexOf(closetag, startPos)
         If EndPos = -1 Then GetTAGContent = "" : Exit Function
 
         If startPos > -1 And EndPos > -1 And EndPos > startPos Then
-            tmpWork = tmp.Substring(startPos, EndPos - startPos)
+            tmpWork = html.Substring(startPos, EndPos - startPos)
             GetTAGContent = tmpWork
         Else
             GetTAGContent = ""
@@ -72,7 +72,7 @@ Public Class PageAnaliser
     End Function
 
     Private Sub BuildResults()
-        Dim tmp As String
+        Dim html As String
         Dim startPos As Integer
         Dim EndPos As Integer
         Dim headData As String
@@ -84,25 +84,25 @@ Public Class PageAnaliser
 
         ' The whole page is lowercased so tag searches ignore case. This also makes the title,
         ' keywords and description lower case.
-        tmp = wOP.proc.sReadedHTML.ToLower
+        html = wOP.proc.sReadedHTML.ToLower
 
-        PageTitle = GetTAGContent(tmp, "<title", "<")
-        headData = GetTAGContent(tmp, "<head", "</head")
+        PageTitle = GetTAGContent(html, "<title", "<")
+        headData = GetTAGContent(html, "<head", "</head")
 
         ' Takes the content attribute of the head's keywords and description meta tags.
         headKeys = System.Text.RegularExpressions.Regex.Match(headData, "<meta(?=[^>]*name\s*=\s*[""']?keywords)[^>]*content\s*=\s*[""']?([^""'>]*)").Groups(1).Value
         headDesc = System.Text.RegularExpressions.Regex.Match(headData, "<meta(?=[^>]*name\s*=\s*[""']?description)[^>]*content\s*=\s*[""']?([^""'>]*)").Groups(1).Value
 
         'body
-        startPos = tmp.IndexOf("<body")
-        EndPos = tmp.IndexOf("</body")
+        startPos = html.IndexOf("<body")
+        EndPos = html.IndexOf("</body")
         ' If body tags are missing or out of order, the whole page is counted.
         If startPos > -1 And EndPos > -1 And EndPos > startPos Then
-            Dim startData As Integer = tmp.IndexOf(">", startPos)
-            tmp = tmp.Substring(startData + 1, EndPos - startData - 1)
+            Dim startData As Integer = html.IndexOf(">", startPos)
+            html = html.Substring(startData + 1, EndPos - startData - 1)
         End If
 
-        rgx = System.Text.RegularExpressions.Regex.Replace(tmp, "<[^>]*>", "")
+        rgx = System.Text.RegularExpressions.Regex.Replace(html, "<[^>]*>", "")
         rgx = rgx.Replace(".", "").Replace(",", "")
         rgx = rgx.Replace(Chr(9), "")
 

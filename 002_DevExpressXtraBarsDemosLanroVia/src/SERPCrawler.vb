@@ -3,36 +3,36 @@ Imports System.Drawing
 Imports System.Windows.Forms
 
 Public Class SERPCrawler
-    Dim tmp As New SERPCollector
+    Dim collector As New SERPCollector
     Dim backBrush1 As New SolidBrush(Color.FromArgb(230, 230, 230))
     Dim backBrush2 As New SolidBrush(Color.FromArgb(255, 255, 255))
     Dim backBrush3 As New SolidBrush(Color.FromArgb(253, 192, 47))
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        tmp.refProject = Utilities.TheProject
-        tmp.name = "1000 siti"
-        tmp.Engine = "google"
-        tmp.Keyword = lblKey.Text
-        tmp.Language = "it"
-        tmp.ExitWhenFound = False
-        tmp.StoreResults = True
-        tmp.SiteToCheck = ""
-        tmp.ResultLimit = 1000
-        tmp.isPR = False
+        collector.refProject = Utilities.TheProject
+        collector.name = "1000 siti"
+        collector.Engine = "google"
+        collector.Keyword = lblKey.Text
+        collector.Language = "it"
+        collector.ExitWhenFound = False
+        collector.StoreResults = True
+        collector.SiteToCheck = ""
+        collector.ResultLimit = 1000
+        collector.isPR = False
         ' Remove before adding, so that clicking again on the same reused collector does not
         ' attach a second copy of each handler, which would run DataReaded, and its message, once
         ' per click.
-        RemoveHandler tmp.ProgressChanged, AddressOf RefreshResults
-        RemoveHandler tmp.DataReaded, AddressOf DataReaded
-        AddHandler tmp.ProgressChanged, AddressOf RefreshResults
-        AddHandler tmp.DataReaded, AddressOf DataReaded
-        tmp.Start()
+        RemoveHandler collector.ProgressChanged, AddressOf RefreshResults
+        RemoveHandler collector.DataReaded, AddressOf DataReaded
+        AddHandler collector.ProgressChanged, AddressOf RefreshResults
+        AddHandler collector.DataReaded, AddressOf DataReaded
+        collector.Start()
     End Sub
     Sub RefreshResults(ByVal sender As Object)
 
     End Sub
     Sub DataReaded(ByVal sender As Object)
 
-        lbGoogle.DataSource = tmp.Links
+        lbGoogle.DataSource = collector.Links
         MessageBox.Show("finito")
     End Sub
 

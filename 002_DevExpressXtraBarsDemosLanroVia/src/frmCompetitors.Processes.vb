@@ -73,12 +73,12 @@ Partial Public Class frmCompetitors
             _sites = Value
             ' Value must not be Nothing. Entries are split on CRLF. Blank entries are skipped, and
             ' kept entries are not trimmed.
-            Dim SLCTOR() As String = Value.Split(New String() {vbCrLf}, StringSplitOptions.None)
+            Dim entries() As String = Value.Split(New String() {vbCrLf}, StringSplitOptions.None)
             URLS.Clear()
-            Dim i As String
-            For Each i In SLCTOR
-                If i.Trim <> "" Then
-                    URLS.Add(i)
+            Dim entry As String
+            For Each entry In entries
+                If entry.Trim <> "" Then
+                    URLS.Add(entry)
                 End If
             Next
         End Set
@@ -90,12 +90,12 @@ Partial Public Class frmCompetitors
         Set(ByVal Value As String)
             _keywords = Value
             ' Same splitting rules as Sites. Value must not be Nothing.
-            Dim SLCTOR() As String = Value.Split(New String() {vbCrLf}, StringSplitOptions.None)
+            Dim entries() As String = Value.Split(New String() {vbCrLf}, StringSplitOptions.None)
             KEYS.Clear()
-            Dim i As String
-            For Each i In SLCTOR
-                If i.Trim <> "" Then
-                    KEYS.Add(i)
+            Dim entry As String
+            For Each entry In entries
+                If entry.Trim <> "" Then
+                    KEYS.Add(entry)
                 End If
             Next
 

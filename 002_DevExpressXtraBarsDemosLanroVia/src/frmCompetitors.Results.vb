@@ -77,19 +77,19 @@ Partial Public Class frmCompetitors
     ''' axis.
     ''' </summary>
     Private Function GetSerie(ByVal xpc As XPCollection) As Series
-        Dim Serie2 As New Series(CType(xpc(0), SEOQueryResult).Name, ViewType.Line)
-        CType(Serie2.Label, PointSeriesLabel).Angle = 45
-        Serie2.PointOptions.ValueDateTimeOptions.Format = DateTimeFormat.MonthAndDay
+        Dim serie As New Series(CType(xpc(0), SEOQueryResult).Name, ViewType.Line)
+        CType(serie.Label, PointSeriesLabel).Angle = 45
+        serie.PointOptions.ValueDateTimeOptions.Format = DateTimeFormat.MonthAndDay
         Dim cont As Integer = 1
         For Each qrs As Object In xpc
             Dim vals As Double() = {CType(qrs, SEOQueryResult).Position * 1}
             If vals(0) > tmpMaxVal Then tmpMaxVal = vals(0)
             ' The argument is the check date as short date text in the current culture. The value
             ' is the position on that date.
-            Serie2.Points.Add(New SeriesPoint(CType(qrs, SEOQueryResult).CheckDate.ToShortDateString, vals))
+            serie.Points.Add(New SeriesPoint(CType(qrs, SEOQueryResult).CheckDate.ToShortDateString, vals))
             cont += 1
         Next
-        Return Serie2
+        Return serie
     End Function
     Private Sub lbGoogle_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbGoogle.DoubleClick
         If lbGoogle.SelectedIndex > -1 Then
@@ -105,7 +105,7 @@ Partial Public Class frmCompetitors
     ''' " followed by its text.
     ''' </summary>
     Private Sub lbGoogle_DrawItem(ByVal sender As System.Object, ByVal e As DevExpress.XtraEditors.ListBoxDrawItemEventArgs) Handles lbGoogle.DrawItem
-        Dim Test As String = lbGoogle.GetItemText(e.Index)
+        Dim itemText As String = lbGoogle.GetItemText(e.Index)
 
         ' Selected rows are always bold black on backBrush3 with a 3D border, even when they match
         ' the checked site.
@@ -114,7 +114,7 @@ Partial Public Class frmCompetitors
             e.Cache.FillRectangle(backBrush3, e.Bounds)
             ControlPaint.DrawBorder3D(e.Graphics, e.Bounds)
             Using bold As New Font(e.Appearance.Font.Name, e.Appearance.Font.Size, FontStyle.Bold)
-                e.Cache.DrawString((e.Index + 1).ToString & ") " & Test, bold, Brushes.Black, e.Bounds, e.Appearance.GetStringFormat)
+                e.Cache.DrawString((e.Index + 1).ToString & ") " & itemText, bold, Brushes.Black, e.Bounds, e.Appearance.GetStringFormat)
             End Using
             e.Handled = True
         Else
@@ -131,13 +131,13 @@ Partial Public Class frmCompetitors
                 Dim checksite As String = SelSERP.SiteToCheck
                 ' Rows whose text contains the focused row's site, ignoring case, are drawn bold
                 ' red so the tracked site stands out among competitors.
-                If Test.ToLower.IndexOf(checksite.ToLower) > -1 Then
+                If itemText.ToLower.IndexOf(checksite.ToLower) > -1 Then
                     Using bold As New Font(e.Appearance.Font.Name, e.Appearance.Font.Size, FontStyle.Bold)
-                        e.Cache.DrawString((e.Index + 1).ToString & ") " & Test, bold, Brushes.Red, e.Bounds, e.Appearance.GetStringFormat)
+                        e.Cache.DrawString((e.Index + 1).ToString & ") " & itemText, bold, Brushes.Red, e.Bounds, e.Appearance.GetStringFormat)
                     End Using
                     e.Handled = True
                 Else
-                    e.Cache.DrawString((e.Index + 1).ToString & ") " & Test, e.Appearance.Font, Brushes.Black, e.Bounds, e.Appearance.GetStringFormat)
+                    e.Cache.DrawString((e.Index + 1).ToString & ") " & itemText, e.Appearance.Font, Brushes.Black, e.Bounds, e.Appearance.GetStringFormat)
                     e.Handled = True
                 End If
             End If
@@ -183,14 +183,14 @@ Partial Public Class frmCompetitors
     End Sub
 
     Private Sub lbMSN_DrawItem(ByVal sender As System.Object, ByVal e As DevExpress.XtraEditors.ListBoxDrawItemEventArgs) Handles lbMSN.DrawItem
-        Dim Test As String = lbMSN.GetItemText(e.Index)
+        Dim itemText As String = lbMSN.GetItemText(e.Index)
 
         If Not (e.State And DrawItemState.Selected) = 0 Then
             ' Indicate that the item is focused.
             e.Cache.FillRectangle(backBrush3, e.Bounds)
             ControlPaint.DrawBorder3D(e.Graphics, e.Bounds)
             Using bold As New Font(e.Appearance.Font.Name, e.Appearance.Font.Size, FontStyle.Bold)
-                e.Cache.DrawString((e.Index + 1).ToString & ") " & Test, bold, Brushes.Black, e.Bounds, e.Appearance.GetStringFormat)
+                e.Cache.DrawString((e.Index + 1).ToString & ") " & itemText, bold, Brushes.Black, e.Bounds, e.Appearance.GetStringFormat)
             End Using
             e.Handled = True
         Else
@@ -202,13 +202,13 @@ Partial Public Class frmCompetitors
             End If
             If Not SelSERP Is Nothing Then
                 Dim checksite As String = SelSERP.SiteToCheck
-                If Test.ToLower.IndexOf(checksite.ToLower) > -1 Then
+                If itemText.ToLower.IndexOf(checksite.ToLower) > -1 Then
                     Using bold As New Font(e.Appearance.Font.Name, e.Appearance.Font.Size, FontStyle.Bold)
-                        e.Cache.DrawString((e.Index + 1).ToString & ") " & Test, bold, Brushes.Red, e.Bounds, e.Appearance.GetStringFormat)
+                        e.Cache.DrawString((e.Index + 1).ToString & ") " & itemText, bold, Brushes.Red, e.Bounds, e.Appearance.GetStringFormat)
                     End Using
                     e.Handled = True
                 Else
-                    e.Cache.DrawString((e.Index + 1).ToString & ") " & Test, e.Appearance.Font, Brushes.Black, e.Bounds, e.Appearance.GetStringFormat)
+                    e.Cache.DrawString((e.Index + 1).ToString & ") " & itemText, e.Appearance.Font, Brushes.Black, e.Bounds, e.Appearance.GetStringFormat)
                     e.Handled = True
                 End If
             End If
@@ -249,14 +249,14 @@ Partial Public Class frmCompetitors
     End Sub
 
     Private Sub lbYahoo_DrawItem(ByVal sender As System.Object, ByVal e As DevExpress.XtraEditors.ListBoxDrawItemEventArgs) Handles lbYahoo.DrawItem
-        Dim Test As String = lbYahoo.GetItemText(e.Index)
+        Dim itemText As String = lbYahoo.GetItemText(e.Index)
 
         If Not (e.State And DrawItemState.Selected) = 0 Then
             ' Indicate that the item is focused.
             e.Cache.FillRectangle(backBrush3, e.Bounds)
             ControlPaint.DrawBorder3D(e.Graphics, e.Bounds)
             Using bold As New Font(e.Appearance.Font.Name, e.Appearance.Font.Size, FontStyle.Bold)
-                e.Cache.DrawString((e.Index + 1).ToString & ") " & Test, bold, Brushes.Black, e.Bounds, e.Appearance.GetStringFormat)
+                e.Cache.DrawString((e.Index + 1).ToString & ") " & itemText, bold, Brushes.Black, e.Bounds, e.Appearance.GetStringFormat)
             End Using
             e.Handled = True
         Else
@@ -268,13 +268,13 @@ Partial Public Class frmCompetitors
             End If
             If Not SelSERP Is Nothing Then
                 Dim checksite As String = SelSERP.SiteToCheck
-                If Test.ToLower.IndexOf(checksite.ToLower) > -1 Then
+                If itemText.ToLower.IndexOf(checksite.ToLower) > -1 Then
                     Using bold As New Font(e.Appearance.Font.Name, e.Appearance.Font.Size, FontStyle.Bold)
-                        e.Cache.DrawString((e.Index + 1).ToString & ") " & Test, bold, Brushes.Red, e.Bounds, e.Appearance.GetStringFormat)
+                        e.Cache.DrawString((e.Index + 1).ToString & ") " & itemText, bold, Brushes.Red, e.Bounds, e.Appearance.GetStringFormat)
                     End Using
                     e.Handled = True
                 Else
-                    e.Cache.DrawString((e.Index + 1).ToString & ") " & Test, e.Appearance.Font, Brushes.Black, e.Bounds, e.Appearance.GetStringFormat)
+                    e.Cache.DrawString((e.Index + 1).ToString & ") " & itemText, e.Appearance.Font, Brushes.Black, e.Bounds, e.Appearance.GetStringFormat)
                     e.Handled = True
                 End If
             End If
@@ -328,13 +328,13 @@ Partial Public Class frmCompetitors
         SelSERP = GridView1.GetRow(GridView1.FocusedRowHandle)
         ' With no focused row there is nothing to show.
         If sr Is Nothing Then Exit Sub
-        Dim tmpkey As String = sr.Keyword
+        Dim keyword As String = sr.Keyword
         Dim googledone As Boolean = False
         Dim yahoodone As Boolean = False
         Dim msndone As Boolean = False
         For Each o As Object In processes
             Dim cl As SERPCollector = CType(o, SERPCollector)
-            If cl.Keyword = tmpkey Then
+            If cl.Keyword = keyword Then
                 Select Case cl.Engine.ToLower
                     Case "google"
                         ' A collector with no links leaves that list showing whatever it was bound
@@ -374,7 +374,7 @@ Partial Public Class frmCompetitors
                 XtraTabControl1.SelectedTabPage = XtraTabControl1.TabPages(1)
         End Select
         ' The history query needs TheProject.
-        If Not TheProject Is Nothing Then BuildCharts(tmpkey)
+        If Not TheProject Is Nothing Then BuildCharts(keyword)
     End Sub
 
     Private Sub BarButtonItem1_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem1.ItemClick
@@ -383,18 +383,18 @@ Partial Public Class frmCompetitors
     End Sub
 
     Private Sub RepositoryItemHyperLinkEdit1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RepositoryItemHyperLinkEdit1.Click
-        Dim cx As SERPCollector = GridView1.GetRow(GridView1.FocusedRowHandle)
+        Dim collector As SERPCollector = GridView1.GetRow(GridView1.FocusedRowHandle)
         ' The lowercased text of the action cell picks the command. Retry and restart both call
         ' StartSingle, the same as start.
         Select Case CType(sender, HyperLinkEdit).Text.ToLower
             Case "stop"
-                cx.StopProcess()
+                collector.StopProcess()
             Case "start"
-                cx.StartSingle()
+                collector.StartSingle()
             Case "retry"
-                cx.StartSingle()
+                collector.StartSingle()
             Case "restart"
-                cx.StartSingle()
+                collector.StartSingle()
         End Select
     End Sub
 

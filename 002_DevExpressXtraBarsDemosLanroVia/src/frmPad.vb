@@ -17,11 +17,11 @@ Public Class frmPad
     End Sub
 
     'Flag for modified changes
-    Private modified_Renamed As Boolean = False
+    Private _modified As Boolean = False
     'Flag for new document
-    Private newDocument_Renamed As Boolean = True
+    Private _newDocument As Boolean = True
     'Document name (filename)
-    Private docName_Renamed As String = ""
+    Private _docName As String = ""
 
     'Underlying text of form
     Public ReadOnly Property RTBMain() As System.Windows.Forms.RichTextBox
@@ -33,10 +33,10 @@ Public Class frmPad
     'Document name (used in the titles and file dialogs)
     Public Property DocName() As String
         Get
-            Return docName_Renamed
+            Return _docName
         End Get
         Set(ByVal value As String)
-            docName_Renamed = value
+            _docName = value
             Me.Text = DocName
         End Set
     End Property
@@ -44,13 +44,13 @@ Public Class frmPad
     'Flag for modified changes with additional notification of the MainForm
     Public Property Modified() As Boolean
         Get
-            Return modified_Renamed
+            Return _modified
         End Get
         Set(ByVal value As Boolean)
             ' Only a real change updates the title and tells the MDI parent, which must be a
             ' frmMain or DirectCast throws.
-            If value <> modified_Renamed Then
-                modified_Renamed = value
+            If value <> _modified Then
+                _modified = value
                 If Modified Then
                     Me.Text = DocName & "*"
                 Else
@@ -67,7 +67,7 @@ Public Class frmPad
     'Flag for new document
     Public ReadOnly Property NewDocument() As Boolean
         Get
-            Return newDocument_Renamed
+            Return _newDocument
         End Get
     End Property
 
@@ -75,7 +75,7 @@ Public Class frmPad
     Public Sub LoadDocument(ByVal fileName As String)
         ' This is set before loading, so if LoadFile throws, NewDocument is already False while
         ' DocName keeps the old name. Modified is left as it was.
-        newDocument_Renamed = False
+        _newDocument = False
         RTBMain.LoadFile(fileName)
         DocName = fileName
     End Sub
@@ -90,7 +90,7 @@ Public Class frmPad
             ' True.
             RTBMain.SaveFile(Dlg.FileName, System.Windows.Forms.RichTextBoxStreamType.RichText)
             DocName = Dlg.FileName
-            newDocument_Renamed = False
+            _newDocument = False
             Modified = False
         End If
     End Sub

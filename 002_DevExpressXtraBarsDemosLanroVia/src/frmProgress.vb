@@ -12,9 +12,9 @@ Public Class frmProgress
             ' Example: "a.com" CRLF CRLF "b.com" gives two URLs.
             Dim listSites() As String = Value.Split(New String() {vbCrLf}, StringSplitOptions.None)
             URLS.Clear()
-            For Each ki As String In listSites
-                If ki.Trim <> "" Then
-                    URLS.Add(ki)
+            For Each entry As String In listSites
+                If entry.Trim <> "" Then
+                    URLS.Add(entry)
                 End If
             Next
         End Set
@@ -28,9 +28,9 @@ Public Class frmProgress
             ' Same splitting as Sites; setting the property again replaces the whole list.
             Dim listKeywords() As String = Value.Split(New String() {vbCrLf}, StringSplitOptions.None)
             KEYS.Clear()
-            For Each ki As String In listKeywords
-                If ki.Trim <> "" Then
-                    KEYS.Add(ki)
+            For Each entry As String In listKeywords
+                If entry.Trim <> "" Then
+                    KEYS.Add(entry)
                 End If
             Next
         End Set
@@ -117,14 +117,14 @@ Public Class frmProgress
     End Sub
 
     Private Sub StartProcess(ByVal engine As String)
-        Dim j As SERPCollector
+        Dim collector As SERPCollector
         For c1 As Integer = 0 To processes.Count - 1
-            j = CType(processes(c1), SERPCollector)
+            collector = CType(processes(c1), SERPCollector)
 
             ' A collector must report Completed before it raises DataReaded, or it is picked
             ' again.
-            If j.Engine.ToLower = engine.ToLower AndAlso Not j.Completed Then
-                j.Start()
+            If collector.Engine.ToLower = engine.ToLower AndAlso Not collector.Completed Then
+                collector.Start()
                 Exit For
             End If
         Next
@@ -144,9 +144,9 @@ Public Class frmProgress
     ''' When a collector finishes, the next pending one for the same engine starts.
     ''' </summary>
     Public Sub DataReaded(ByVal sender As Object)
-        Dim j As SERPCollector
-        j = CType(sender, SERPCollector)
-        StartProcess(j.Engine.ToLower)
+        Dim collector As SERPCollector
+        collector = CType(sender, SERPCollector)
+        StartProcess(collector.Engine.ToLower)
     End Sub
 
     Private Sub g1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles g1.Click

@@ -135,7 +135,7 @@ Public Class WebJobsTests
             Assert.Equal({"www.seotools.example", "www.rankguide.example", "www.seoblog.example", "www.seotools.example", "www.seotools.example"},
                          f.lbGoogle.Items.Cast(Of SiteInfo).Select(Function(s) s.SiteName))
             ' A thousand results take pages of a hundred: the second page was asked for, and was empty.
-            Assert.Contains("start=100", CType(FieldOf(f, "tmp"), SERPCollector).wOP.proc.URL)
+            Assert.Contains("start=100", CType(FieldOf(f, "collector"), SERPCollector).wOP.proc.URL)
 
             f.lblKey.Text = "web hosting"
             f.Button1.PerformClick()
@@ -145,7 +145,7 @@ Public Class WebJobsTests
             f.lblKey.Text = "q&a"
             f.Button1.PerformClick()
             WaitFor(Function() user.Messages.Count = 3)
-            Assert.Contains("q=q%26a&", CType(FieldOf(f, "tmp"), SERPCollector).wOP.proc.URL)
+            Assert.Contains("q=q%26a&", CType(FieldOf(f, "collector"), SERPCollector).wOP.proc.URL)
         End Using
     End Sub
 
