@@ -13,10 +13,7 @@ Public Class CKeyword
             _keyword = Value
             ' Word count splits the trimmed value on single spaces, so "a  b" counts 3 words and
             ' an empty keyword counts 1.
-            Dim sTest As String = Value.Trim()
-            Dim c() As Char = {" "c}
-            Dim words() As String = sTest.Split(c)
-            _words = words.Length
+            _words = Value.Trim().Split(" "c).Length
         End Set
     End Property
 

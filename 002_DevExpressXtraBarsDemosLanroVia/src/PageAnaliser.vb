@@ -48,11 +48,9 @@ Public Class PageAnaliser
     Private Function GetTAGContent(ByVal html As String, ByVal tag As String, ByVal closetag As String) As String
         Dim startPos As Integer
         Dim EndPos As Integer
-        Dim tmpWork As String
 
         GetTAGContent = ""
 
-        tmpWork = ""
         startPos = html.IndexOf(tag.ToLower)
         If startPos = -1 Then GetTAGContent = "" : Exit Function
 
@@ -63,8 +61,7 @@ Public Class PageAnaliser
         If EndPos = -1 Then GetTAGContent = "" : Exit Function
 
         If startPos > -1 And EndPos > -1 And EndPos > startPos Then
-            tmpWork = html.Substring(startPos, EndPos - startPos)
-            GetTAGContent = tmpWork
+            GetTAGContent = html.Substring(startPos, EndPos - startPos)
         Else
             GetTAGContent = ""
         End If

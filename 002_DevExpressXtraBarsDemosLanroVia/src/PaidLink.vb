@@ -25,12 +25,8 @@ Public Class PaidLink
         Get
             Dim dt As Date
             Dim crit As BinaryOperator
-            Dim srt As SortProperty
-            Dim m_sort(0) As DevExpress.Xpo.SortProperty
-            srt = New SortProperty("Oid", SortingDirection.Descending)
-            m_sort(0) = srt
             crit = New BinaryOperator("Link.Oid", Me.Oid)
-            Dim coll As New DevExpress.Xpo.XPCollection(GetType(LinkPayment), crit, m_sort)
+            Dim coll As New DevExpress.Xpo.XPCollection(GetType(LinkPayment), crit, New SortProperty("Oid", SortingDirection.Descending))
             coll.TopReturnedObjects = 1
             If coll.Count > 0 Then
                 dt = DirectCast(coll.Object(0), LinkPayment).ExpireDate

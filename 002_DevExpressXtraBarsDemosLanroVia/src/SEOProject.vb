@@ -90,9 +90,7 @@ Public Class SEOProject
 
 
     Public Overrides Function ToString() As String
-        Dim retval As String
-        retval = Me.Name
-        Return retval
+        Return Me.Name
     End Function
 End Class
 

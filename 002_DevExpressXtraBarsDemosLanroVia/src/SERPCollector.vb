@@ -112,10 +112,8 @@ Public Class SERPCollector
     ''' Rows keep the collection's order, and Site takes the stored BaseURL.
     ''' </summary>
     Private Function AddSerieToTable(ByVal dt As DataTable, ByVal xpc As DevExpress.Xpo.XPCollection) As DataTable
-        For Each obj As Object In xpc
-            Dim arg(0) As Double
-            arg(0) = (DirectCast(obj, SEOQueryResult).Position) * 1
-            dt.Rows.Add(DirectCast(obj, SEOQueryResult).Keyword, DirectCast(obj, SEOQueryResult).CheckDate.ToShortDateString, DirectCast(obj, SEOQueryResult).BaseURL, DirectCast(obj, SEOQueryResult).Position)
+        For Each result As SEOQueryResult In xpc
+            dt.Rows.Add(result.Keyword, result.CheckDate.ToShortDateString, result.BaseURL, result.Position)
         Next
         AddSerieToTable = dt
     End Function
@@ -323,7 +321,7 @@ Public Class SERPCollector
         Me.wOP.Start()
     End Sub
     Private Sub AddResults(ByVal s As String)
-        If s Is Nothing = False Then
+        If s IsNot Nothing Then
             Try
                 Dim i As Integer
                 Dim sToFind As String = ""

@@ -29,9 +29,7 @@ Public Class VersionChecker
 
     Public ReadOnly Property IsChanged() As Boolean
         Get
-            Dim out As Boolean
-            out = Not (thisVersion = newVersion)
-            Return out
+            Return Not (thisVersion = newVersion)
         End Get
     End Property
 

@@ -257,14 +257,13 @@ Partial Public Class frmCompetitors
                     ' keyword. findResults returns the first match in the list, which is the first
                     ' site's collector, because sites form the outer loop. For the first site no
                     ' reference is set, since its collector is not in the list yet.
-                    If CInt(i) > 0 Then
+                    If i > 0 Then
                         p.UseResults = True
-                        Dim prev As SERPCollector = findResults("google", KEYS(q).ToString)
-                        p.ReferenceSERP = prev
+                        p.ReferenceSERP = findResults("google", KEYS(q).ToString)
                     End If
 
-                    AddHandler p.ProgressChanged, New SERPCollector.ProgressChangedEventHandler(AddressOf RefreshResults)
-                    AddHandler p.DataReaded, New SERPCollector.DataReadedEventHandler(AddressOf DataReaded)
+                    AddHandler p.ProgressChanged, AddressOf RefreshResults
+                    AddHandler p.DataReaded, AddressOf DataReaded
                     ' Order in the list is site, then keyword, then engine (Google, MSN, Yahoo).
                     ' Example: 2 sites, 3 keywords, Google and Yahoo give 2 × 3 × 2 = 12
                     ' collectors.
@@ -295,14 +294,13 @@ Partial Public Class frmCompetitors
                     p.SiteToCheck = URLS(i).ToString
                     p.ResultLimit = LimitResults
                     p.isPR = isPR
-                    If CInt(i) > 0 Then
+                    If i > 0 Then
                         p.UseResults = True
-                        Dim prev As SERPCollector = findResults("msn", KEYS(q).ToString)
-                        p.ReferenceSERP = prev
+                        p.ReferenceSERP = findResults("msn", KEYS(q).ToString)
                     End If
 
-                    AddHandler p.ProgressChanged, New SERPCollector.ProgressChangedEventHandler(AddressOf RefreshResults)
-                    AddHandler p.DataReaded, New SERPCollector.DataReadedEventHandler(AddressOf DataReaded)
+                    AddHandler p.ProgressChanged, AddressOf RefreshResults
+                    AddHandler p.DataReaded, AddressOf DataReaded
                     processes.Add(p)
                 End If
                 If isYahoo Then
@@ -330,14 +328,13 @@ Partial Public Class frmCompetitors
                     p.SiteToCheck = URLS(i).ToString
                     p.ResultLimit = LimitResults
                     p.isPR = isPR
-                    If CInt(i) > 0 Then
+                    If i > 0 Then
                         p.UseResults = True
-                        Dim prev As SERPCollector = findResults("yahoo", KEYS(q).ToString)
-                        p.ReferenceSERP = prev
+                        p.ReferenceSERP = findResults("yahoo", KEYS(q).ToString)
                     End If
 
-                    AddHandler p.ProgressChanged, New SERPCollector.ProgressChangedEventHandler(AddressOf RefreshResults)
-                    AddHandler p.DataReaded, New SERPCollector.DataReadedEventHandler(AddressOf DataReaded)
+                    AddHandler p.ProgressChanged, AddressOf RefreshResults
+                    AddHandler p.DataReaded, AddressOf DataReaded
                     processes.Add(p)
                 End If
             Next
@@ -364,7 +361,7 @@ Partial Public Class frmCompetitors
 
     Public ReadOnly Property isFinished() As Boolean
         Get
-            ' Finished needs a started run with every collector at status 2 or higher. An empty
+            ' Finished needs a started run with every collector at Readed or past it. An empty
             ' list counts as finished once started.
             If Not isStarted Then
                 Return False
@@ -372,7 +369,7 @@ Partial Public Class frmCompetitors
             If Not isRunning Then
                 For i As Integer = 0 To processes.Count - 1
                     Dim p As SERPCollector = processes(i)
-                    If p.status < 2 Then
+                    If p.status < OperationStatus.Readed Then
                         Return False
                     End If
                 Next
@@ -390,8 +387,8 @@ Partial Public Class frmCompetitors
             End If
             For i As Integer = 0 To processes.Count - 1
                 Dim p As SERPCollector = processes(i)
-                ' A status below 2 counts as not done. Any such collector keeps the run active.
-                If p.status < 2 Then
+                ' A status before Readed counts as not done. Any such collector keeps the run active.
+                If p.status < OperationStatus.Readed Then
                     Return True
                 End If
             Next
@@ -440,9 +437,7 @@ Partial Public Class frmCompetitors
         ' Two clicks count as a double-click. Only a hit on a data row opens that collector's
         ' query page.
         If e.Clicks = 2 Then
-            Dim View As GridView = GridView1
-            Dim pt As New Point(e.X, e.Y)
-            Dim info As GridHitInfo = View.CalcHitInfo(pt)
+            Dim info As GridHitInfo = GridView1.CalcHitInfo(New Point(e.X, e.Y))
             If info.InRow Then
                 Dim p As SERPCollector = GridView1.GetRow(info.RowHandle)
 

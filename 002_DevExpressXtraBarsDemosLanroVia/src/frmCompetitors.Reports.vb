@@ -23,8 +23,6 @@ Partial Public Class frmCompetitors
     ''' keyword; only the first SERPCollector seen for each keyword is charted.
     ''' </summary>
     Private Sub SimpleButton6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SimpleButton6.Click
-        Dim rp As New rptKeywordGraphs()
-
         Dim ht As New Hashtable()
         Dim s As SERPCollector
         Dim rptChild As rptKeywordGraphs
@@ -75,7 +73,6 @@ Partial Public Class frmCompetitors
 
             End If
         Next
-        rp.Dispose()
 
     End Sub
 

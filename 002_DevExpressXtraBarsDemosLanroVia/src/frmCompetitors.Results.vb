@@ -36,8 +36,7 @@ Partial Public Class frmCompetitors
                 If Not xpc Is Nothing AndAlso xpc.Count > 0 Then
 
 
-                    Dim ser As Series = Nothing
-                    ser = GetSerie(xpc)
+                    Dim ser As Series = GetSerie(xpc)
                     Select Case cl.Engine.ToLower
                         Case "google"
                             GoogleChart.Series.Add(ser)
@@ -80,23 +79,19 @@ Partial Public Class frmCompetitors
         Dim serie As New Series(CType(xpc(0), SEOQueryResult).Name, ViewType.Line)
         CType(serie.Label, PointSeriesLabel).Angle = 45
         serie.PointOptions.ValueDateTimeOptions.Format = DateTimeFormat.MonthAndDay
-        Dim cont As Integer = 1
-        For Each qrs As Object In xpc
-            Dim vals As Double() = {CType(qrs, SEOQueryResult).Position * 1}
+        For Each qrs As SEOQueryResult In xpc
+            Dim vals As Double() = {qrs.Position}
             If vals(0) > tmpMaxVal Then tmpMaxVal = vals(0)
             ' The argument is the check date as short date text in the current culture. The value
             ' is the position on that date.
-            serie.Points.Add(New SeriesPoint(CType(qrs, SEOQueryResult).CheckDate.ToShortDateString, vals))
-            cont += 1
+            serie.Points.Add(New SeriesPoint(qrs.CheckDate.ToShortDateString, vals))
         Next
         Return serie
     End Function
     Private Sub lbGoogle_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbGoogle.DoubleClick
         If lbGoogle.SelectedIndex > -1 Then
             Dim si As SiteInfo = lbGoogle.SelectedItem
-            Dim tmpURL As String = ""
-            tmpURL = si.URL
-            Process.Start(If(tmpURL.StartsWith("https://"), "", "http://") & tmpURL.Replace("http://", ""))
+            Process.Start(If(si.URL.StartsWith("https://"), "", "http://") & si.URL.Replace("http://", ""))
         End If
     End Sub
 
@@ -150,7 +145,7 @@ Partial Public Class frmCompetitors
         If e.Button = Windows.Forms.MouseButtons.Right Then
 
             ' The menu opens at the cursor's screen position.
-            PopupMenu1.ShowPopup(New Point(Cursor.Position.X, Cursor.Position.Y))
+            PopupMenu1.ShowPopup(Cursor.Position)
 
         End If
     End Sub
@@ -176,9 +171,7 @@ Partial Public Class frmCompetitors
     Private Sub lbMSN_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbMSN.DoubleClick
         If lbMSN.SelectedIndex > -1 Then
             Dim si As SiteInfo = lbMSN.SelectedItem
-            Dim tmpURL As String = ""
-            tmpURL = si.URL
-            Process.Start(If(tmpURL.StartsWith("https://"), "", "http://") & tmpURL.Replace("http://", ""))
+            Process.Start(If(si.URL.StartsWith("https://"), "", "http://") & si.URL.Replace("http://", ""))
         End If
     End Sub
 
@@ -220,7 +213,7 @@ Partial Public Class frmCompetitors
     Private Sub lbMSN_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lbMSN.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Right Then
 
-            PopupMenu1.ShowPopup(New Point(Cursor.Position.X, Cursor.Position.Y))
+            PopupMenu1.ShowPopup(Cursor.Position)
 
         End If
     End Sub
@@ -242,9 +235,7 @@ Partial Public Class frmCompetitors
     Private Sub lbYahoo_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbYahoo.DoubleClick
         If lbYahoo.SelectedIndex > -1 Then
             Dim si As SiteInfo = lbYahoo.SelectedItem
-            Dim tmpURL As String = ""
-            tmpURL = si.URL
-            Process.Start(If(tmpURL.StartsWith("https://"), "", "http://") & tmpURL.Replace("http://", ""))
+            Process.Start(If(si.URL.StartsWith("https://"), "", "http://") & si.URL.Replace("http://", ""))
         End If
     End Sub
 
@@ -285,7 +276,7 @@ Partial Public Class frmCompetitors
     Private Sub lbYahoo_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lbYahoo.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Right Then
 
-            PopupMenu1.ShowPopup(New Point(Cursor.Position.X, Cursor.Position.Y))
+            PopupMenu1.ShowPopup(Cursor.Position)
 
         End If
     End Sub
@@ -325,15 +316,14 @@ Partial Public Class frmCompetitors
     ''' </summary>
     Private Sub GridView1_FocusedRowChanged(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Base.FocusedRowChangedEventArgs) Handles GridView1.FocusedRowChanged
         Dim sr As SERPCollector = GridView1.GetRow(GridView1.FocusedRowHandle)
-        SelSERP = GridView1.GetRow(GridView1.FocusedRowHandle)
+        SelSERP = sr
         ' With no focused row there is nothing to show.
         If sr Is Nothing Then Exit Sub
         Dim keyword As String = sr.Keyword
         Dim googledone As Boolean = False
         Dim yahoodone As Boolean = False
         Dim msndone As Boolean = False
-        For Each o As Object In processes
-            Dim cl As SERPCollector = CType(o, SERPCollector)
+        For Each cl As SERPCollector In processes
             If cl.Keyword = keyword Then
                 Select Case cl.Engine.ToLower
                     Case "google"

@@ -85,8 +85,7 @@ Public Class frmManageLinks
         hi = GridView2.CalcHitInfo(New Point(e.X, e.Y))
         If hi.InRow Then
             ' selPay is set only by clicking a row in the payments grid.
-            Dim slk As LinkPayment = CType(Me.GridView2.GetRow(hi.RowHandle), LinkPayment)
-            selPay = slk
+            selPay = CType(Me.GridView2.GetRow(hi.RowHandle), LinkPayment)
         End If
     End Sub
 

@@ -54,10 +54,10 @@ Public Class frmPad
                 If Modified Then
                     Me.Text = DocName & "*"
                 Else
-                    Me.Text = (DocName & "")
+                    Me.Text = DocName
                 End If
                 If Me.MdiParent IsNot Nothing Then
-                    DirectCast(CObj(Me.MdiParent), frmMain).UpdateText()
+                    DirectCast(Me.MdiParent, frmMain).UpdateText()
                 End If
             End If
         End Set

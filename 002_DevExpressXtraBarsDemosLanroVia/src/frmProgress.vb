@@ -117,10 +117,7 @@ Public Class frmProgress
     End Sub
 
     Private Sub StartProcess(ByVal engine As String)
-        Dim collector As SERPCollector
-        For c1 As Integer = 0 To processes.Count - 1
-            collector = CType(processes(c1), SERPCollector)
-
+        For Each collector As SERPCollector In processes
             ' A collector must report Completed before it raises DataReaded, or it is picked
             ' again.
             If collector.Engine.ToLower = engine.ToLower AndAlso Not collector.Completed Then
@@ -144,9 +141,7 @@ Public Class frmProgress
     ''' When a collector finishes, the next pending one for the same engine starts.
     ''' </summary>
     Public Sub DataReaded(ByVal sender As Object)
-        Dim collector As SERPCollector
-        collector = CType(sender, SERPCollector)
-        StartProcess(collector.Engine.ToLower)
+        StartProcess(CType(sender, SERPCollector).Engine.ToLower)
     End Sub
 
     Private Sub g1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles g1.Click
