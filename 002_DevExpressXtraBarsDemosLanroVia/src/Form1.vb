@@ -11,14 +11,14 @@ Public Class Form1
 
     Private Sub MemoEdit1_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MemoEdit1.KeyUp
         If e.KeyCode = Keys.Enter Then
-            Me.Keywords = MemoEdit1.Text.ToLower.Split(Chr(13))
+            Me.Keywords = MemoEdit1.Text.ToLower.Split(ControlChars.Cr)
             BuildKeywords()
             If MemoEdit2.Text <> "" Then
                 RecalcDensity()
             End If
         Else
             If e.Control = True AndAlso e.KeyCode = Keys.V Then
-                Me.Keywords = MemoEdit1.Text.ToLower.Split(Chr(13))
+                Me.Keywords = MemoEdit1.Text.ToLower.Split(ControlChars.Cr)
                 BuildKeywords()
 
                 If MemoEdit2.Text <> "" Then
@@ -72,7 +72,7 @@ Public Class Form1
     Private Sub RecalcDensity()
         ' CR becomes a space and LF is dropped, so words on either side of a line break are still
         ' counted separately.
-        Dim s As String = MemoEdit2.Text.ToLower.Replace(Chr(13), " ").Replace(vbLf, "")
+        Dim s As String = MemoEdit2.Text.ToLower.Replace(ControlChars.Cr, " ").Replace(vbLf, "")
 
         Dim al As String() = s.Split(" "c)
         Dim words As Integer = 0

@@ -101,7 +101,7 @@ Public Class PageAnaliser
 
         rgx = System.Text.RegularExpressions.Regex.Replace(html, "<[^>]*>", "")
         rgx = rgx.Replace(".", "").Replace(",", "")
-        rgx = rgx.Replace(Chr(9), "")
+        rgx = rgx.Replace(ControlChars.Tab, "")
 
         ' Whitespace runs are collapsed to one space first, so Split with its default space
         ' delimiter gives no empty entries between words.

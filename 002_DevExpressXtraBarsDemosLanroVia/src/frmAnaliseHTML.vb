@@ -52,7 +52,7 @@ Public Class frmAnaliseHTML
             Me.Invoke(d, New Object() {s})
         Else
             ' Do the actual work of updating the UI
-            summary.Text += s + Chr(13) + Chr(10)
+            summary.Text += s + vbCrLf
         End If
     End Sub
 
@@ -131,11 +131,11 @@ Public Class frmAnaliseHTML
         If DocumentReady = False Then
             DocumentReady = True
             If wb1.Url.ToString <> "about:blank" Then
-                AddSummary("Page Title " + Chr(13) + Chr(10) + "------------------------" + Chr(13) + Chr(10) + stats.PageTitle + Chr(13) + Chr(10))
-                AddSummary("Head Description " + Chr(13) + Chr(10) + "------------------------" + Chr(13) + Chr(10) + GetMetaContent("description") + Chr(13) + Chr(10))
-                AddSummary("Head Keywords " + Chr(13) + Chr(10) + "------------------------" + Chr(13) + Chr(10) + GetMetaContent("keywords") + Chr(13) + Chr(10))
+                AddSummary("Page Title " + vbCrLf + "------------------------" + vbCrLf + stats.PageTitle + vbCrLf)
+                AddSummary("Head Description " + vbCrLf + "------------------------" + vbCrLf + GetMetaContent("description") + vbCrLf)
+                AddSummary("Head Keywords " + vbCrLf + "------------------------" + vbCrLf + GetMetaContent("keywords") + vbCrLf)
                 ' Counts the distinct entries in WordList, not total occurrences.
-                AddSummary("Word Count : " + stats.WordList.Count.ToString + Chr(13) + Chr(10))
+                AddSummary("Word Count : " + stats.WordList.Count.ToString + vbCrLf)
                 ' Clearing the browser raises DocumentCompleted again; DocumentReady is already
                 ' True, so that call does nothing.
                 wb1.Navigate("about:blank")
