@@ -188,7 +188,6 @@ Public Class HTMLReader
             For Each match In Matches
 
                 Dim l_sLink As String = match.Groups("HRef").Value
-                l_sLink.Trim()
 
                 If l_sLink <> "" Then
                     If Left(l_sLink, 1) <> "#" Then

@@ -5,7 +5,7 @@
 Public Class WebOperation
 
     Public WithEvents proc As New WebProcess
-    Public _status As Integer = 0
+    Public _status As OperationStatus = OperationStatus.Idle
     Public _name As String
     Public _progress As Integer = 0
 
@@ -23,12 +23,9 @@ Public Class WebOperation
         End Set
     End Property
 
-    ''' <summary>
-    ''' Stored as an Integer and cast to the enum on read.
-    ''' </summary>
     Public Property status() As OperationStatus
         Get
-            Return CType(_status, OperationStatus)
+            Return _status
         End Get
         Set(ByVal value As OperationStatus)
             _status = value

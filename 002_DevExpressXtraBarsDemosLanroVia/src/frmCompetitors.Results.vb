@@ -486,7 +486,7 @@ Partial Public Class frmCompetitors
         g1.Print()
     End Sub
 
-    Private Sub SimpleButton4_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SimpleButton4.Click
+    Private Sub SimpleButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SimpleButton4.Click
         Dim sfd As New SaveFileDialog
         ' The free version offers only HTML and text.
         If FreeVer Then

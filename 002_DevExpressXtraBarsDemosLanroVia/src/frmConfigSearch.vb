@@ -10,7 +10,7 @@ Public Class frmConfigSearch
     ''' <summary>
     ''' Closes without touching My.Settings, so edits are discarded.
     ''' </summary>
-    Private Sub SimpleButton2_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SimpleButton2.Click
+    Private Sub SimpleButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SimpleButton2.Click
         Me.Close()
     End Sub
 
