@@ -1,5 +1,3 @@
-using System.Drawing;
-
 namespace DevExpress.XtraCharts {
 	/// <summary>
 	/// Chooses whether runtime selection picks a whole series or a single point.

@@ -1,6 +1,5 @@
 using System;
 using System.ComponentModel;
-using System.ComponentModel.Design;
 
 namespace DevExpress.XtraCharts.Design {
     public class ChartControlTypeConverter : ChartTypeConverter {
