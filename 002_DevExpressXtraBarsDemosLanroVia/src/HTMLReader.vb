@@ -72,25 +72,25 @@ Public Class HTMLReader
         Dim strPattern As String = GetExpressionForTagContents(strTagName)
 
         ' Find the matching item
-        Dim mCollection As Match
+        Dim mMatch As Match
         ' Singleline lets a match cross line breaks, and IgnoreCase lets "Body" match <BODY>.
         Dim Options As RegexOptions = RegexOptions.IgnoreCase Or RegexOptions.Singleline
 
-        mCollection = Regex.Match(source, strPattern, Options)
+        mMatch = Regex.Match(source, strPattern, Options)
         Dim mValue As String = ""
         ' With no matching end tag, fall back to the opening tag plus one following character,
         ' e.g. "<title>A"; if neither matches, the result is empty.
-        If mCollection.Value = "" Then
+        If mMatch.Value = "" Then
             Dim strFirstPattern As String = "<" + strTagName + "(>|\s+[^>]*>)[^<]"
 
-            mCollection = Regex.Match(source, strFirstPattern, Options)
-            If mCollection Is Nothing Then
+            mMatch = Regex.Match(source, strFirstPattern, Options)
+            If mMatch Is Nothing Then
                 mValue = source
             Else
-                mValue = mCollection.Value
+                mValue = mMatch.Value
             End If
         Else
-            mValue = mCollection.Value
+            mValue = mMatch.Value
         End If
         Return mValue
     End Function

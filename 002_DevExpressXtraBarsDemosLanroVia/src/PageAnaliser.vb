@@ -75,7 +75,7 @@ Public Class PageAnaliser
         Dim headData As String
         Dim WordsArr As String()
         Dim ind As Integer
-        Dim rgx As String
+        Dim text As String
         Dim Perc As Double
 
 
@@ -99,13 +99,13 @@ Public Class PageAnaliser
             html = html.Substring(startData + 1, EndPos - startData - 1)
         End If
 
-        rgx = System.Text.RegularExpressions.Regex.Replace(html, "<[^>]*>", "")
-        rgx = rgx.Replace(".", "").Replace(",", "")
-        rgx = rgx.Replace(ControlChars.Tab, "")
+        text = System.Text.RegularExpressions.Regex.Replace(html, "<[^>]*>", "")
+        text = text.Replace(".", "").Replace(",", "")
+        text = text.Replace(ControlChars.Tab, "")
 
         ' Whitespace runs are collapsed to one space first, so Split with its default space
         ' delimiter gives no empty entries between words.
-        WordsArr = Split(System.Text.RegularExpressions.Regex.Replace(rgx, "\s+", Space(1)))
+        WordsArr = Split(System.Text.RegularExpressions.Regex.Replace(text, "\s+", Space(1)))
         ' Shares are taken over all tokens, skipped ones included. For example, 200 tokens give
         ' 0.5 percent per occurrence.
         Perc = 100 / WordsArr.Length

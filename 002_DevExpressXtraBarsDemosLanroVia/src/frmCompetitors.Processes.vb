@@ -37,8 +37,7 @@ Partial Public Class frmCompetitors
     Private backBrush2 As New SolidBrush(Color.FromArgb(255, 255, 255))
     Private backBrush3 As New SolidBrush(Color.FromArgb(253, 192, 47))
     Private SelectedURL As String = ""
-    Private tmpMinVal As Integer = 0
-    Private tmpMaxVal As Integer = 100
+    Private maxPosition As Integer = 100
 #End Region
 
     Public Sub New()

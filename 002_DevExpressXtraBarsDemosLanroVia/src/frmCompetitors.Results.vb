@@ -17,10 +17,10 @@ Partial Public Class frmCompetitors
     ''' </summary>
     Private Sub BuildCharts(ByVal thekey As String)
         lastGraphKey = thekey
-        ' Reset here because GetSerie raises tmpMaxVal across every series built in this call, for
+        ' Reset here because GetSerie raises maxPosition across every series built in this call, for
         ' all engines. A chart's Y ceiling is therefore the largest position seen so far in the
         ' loop, not only that chart's own maximum.
-        tmpMaxVal = 0
+        maxPosition = 0
         GoogleChart.Series.Clear()
         MSNChart.Series.Clear()
         YahooChart.Series.Clear()
@@ -44,7 +44,7 @@ Partial Public Class frmCompetitors
                             ' Leaves 20% headroom above the largest position. With a maximum of 30
                             ' the axis runs from 0 to 36. If every position is 0, both bounds are
                             ' 0.
-                            CType(GoogleChart.Diagram, XYDiagram).AxisY.Range.MaxValue = tmpMaxVal + tmpMaxVal / 5
+                            CType(GoogleChart.Diagram, XYDiagram).AxisY.Range.MaxValue = maxPosition + maxPosition / 5
                             ' Snapshots are taken after each series is added, so the reset buttons
                             ' restore the range of the latest build. Clone keeps them apart from
                             ' later zooming of the live range.
@@ -53,13 +53,13 @@ Partial Public Class frmCompetitors
                         Case "msn"
                             MSNChart.Series.Add(ser)
                             CType(MSNChart.Diagram, XYDiagram).AxisY.Range.MinValue = 0
-                            CType(MSNChart.Diagram, XYDiagram).AxisY.Range.MaxValue = tmpMaxVal + tmpMaxVal / 5
+                            CType(MSNChart.Diagram, XYDiagram).AxisY.Range.MaxValue = maxPosition + maxPosition / 5
                             MSNdefaultRangeX = CType(CType(MSNChart.Diagram, XYDiagram).AxisX.Range.Clone(), AxisRange)
                             MSNdefaultRangeY = CType(CType(MSNChart.Diagram, XYDiagram).AxisY.Range.Clone(), AxisRange)
                         Case "yahoo"
                             YahooChart.Series.Add(ser)
                             CType(YahooChart.Diagram, XYDiagram).AxisY.Range.MinValue = 0
-                            CType(YahooChart.Diagram, XYDiagram).AxisY.Range.MaxValue = tmpMaxVal + tmpMaxVal / 5
+                            CType(YahooChart.Diagram, XYDiagram).AxisY.Range.MaxValue = maxPosition + maxPosition / 5
                             YahoodefaultRangeX = CType(CType(YahooChart.Diagram, XYDiagram).AxisX.Range.Clone(), AxisRange)
                             YahoodefaultRangeY = CType(CType(YahooChart.Diagram, XYDiagram).AxisY.Range.Clone(), AxisRange)
                     End Select
@@ -72,7 +72,7 @@ Partial Public Class frmCompetitors
     End Sub
     ''' <summary>
     ''' Builds one line series named after the first row, with one point per row in collection
-    ''' order. It also raises tmpMaxVal to the largest position, which BuildCharts uses for the Y
+    ''' order. It also raises maxPosition to the largest position, which BuildCharts uses for the Y
     ''' axis.
     ''' </summary>
     Private Function GetSerie(ByVal xpc As XPCollection) As Series
@@ -81,7 +81,7 @@ Partial Public Class frmCompetitors
         serie.PointOptions.ValueDateTimeOptions.Format = DateTimeFormat.MonthAndDay
         For Each qrs As SEOQueryResult In xpc
             Dim vals As Double() = {qrs.Position}
-            If vals(0) > tmpMaxVal Then tmpMaxVal = vals(0)
+            If vals(0) > maxPosition Then maxPosition = vals(0)
             ' The argument is the check date as short date text in the current culture. The value
             ' is the position on that date.
             serie.Points.Add(New SeriesPoint(qrs.CheckDate.ToShortDateString, vals))
