@@ -44,17 +44,10 @@ Partial Public Class frmCompetitors
     Private _sites As String
     Private _keywords As String
 
-    ''' <summary>
-    ''' An Int32 field starts at 0 if it is never assigned.
-    ''' </summary>
     Public LimitResults As Int32
     Public isUniqueURL As Boolean
 
 
-    ''' <summary>
-    ''' Object fields start as Nothing, so SelSERP, refProject and selLanguage are unset until
-    ''' assigned.
-    ''' </summary>
     Public SelSERP As SERPCollector
 
     Public refProject As SEOProject
@@ -75,10 +68,6 @@ Partial Public Class frmCompetitors
     Private YahoodefaultRangeX As AxisRange
     Private YahoodefaultRangeY As AxisRange
 
-    ''' <summary>
-    ''' A String field starts as Nothing, so comparisons against it must allow for Nothing before
-    ''' the first assignment.
-    ''' </summary>
     Private lastGraphKey As String
 
     'Form esegue l'override del metodo Dispose per pulire l'elenco dei componenti.
