@@ -116,7 +116,7 @@ Public Class Form1
     End Sub
 
     Private Sub SimpleButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SimpleButton2.Click
-        MemoEdit2.Text = RemoveHtml(If(txtURL.Text.StartsWith("https://"), "", "http://") & txtURL.Text.Replace("http://", ""))
+        MemoEdit2.Text = RemoveHtml(FullURL(txtURL.Text))
         Me.RecalcDensity()
 
     End Sub

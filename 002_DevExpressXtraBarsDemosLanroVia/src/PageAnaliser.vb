@@ -135,7 +135,7 @@ Public Class PageAnaliser
     End Sub
 
     Public Sub Run()
-        wOP.proc.URL = If(SiteToCheck.StartsWith("https://"), "", "http://") + SiteToCheck.Replace("http://", "")
+        wOP.proc.URL = FullURL(SiteToCheck)
         ' Cleared so counts do not add up across runs.
         WordList.Clear()
         wOP.Start()

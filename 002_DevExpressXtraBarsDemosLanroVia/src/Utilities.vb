@@ -20,6 +20,14 @@ Public Module Utilities
     Public GlobalRanks As New Hashtable
 
     ''' <summary>
+    ''' The address to request for a site or page as the user gave it: "http://" goes in front,
+    ''' once, unless it is an https address, which is kept as it is.
+    ''' </summary>
+    Public Function FullURL(ByVal url As String) As String
+        Return If(url.StartsWith("https://"), "", "http://") & url.Replace("http://", "")
+    End Function
+
+    ''' <summary>
     ''' The PageRank toolbar checksum of a URL: "6" followed by the lookup2 hash of "info:" and the
     ''' URL, seeded with &amp;HE6359A60.
     ''' </summary>

@@ -68,7 +68,7 @@ Public Class frmAnaliseHTML
         ' Cleared so the next DocumentCompleted writes the summary once for this analysis.
         DocumentReady = False
 
-        wb1.Navigate(If(SiteToCheck.StartsWith("https://"), "", "http://") + SiteToCheck.Replace("http://", ""))
+        wb1.Navigate(FullURL(SiteToCheck))
 
 
     End Sub

@@ -91,7 +91,7 @@ Partial Public Class frmCompetitors
     Private Sub lbGoogle_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbGoogle.DoubleClick
         If lbGoogle.SelectedIndex > -1 Then
             Dim si As SiteInfo = lbGoogle.SelectedItem
-            Process.Start(If(si.URL.StartsWith("https://"), "", "http://") & si.URL.Replace("http://", ""))
+            Process.Start(FullURL(si.URL))
         End If
     End Sub
 
@@ -171,7 +171,7 @@ Partial Public Class frmCompetitors
     Private Sub lbMSN_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbMSN.DoubleClick
         If lbMSN.SelectedIndex > -1 Then
             Dim si As SiteInfo = lbMSN.SelectedItem
-            Process.Start(If(si.URL.StartsWith("https://"), "", "http://") & si.URL.Replace("http://", ""))
+            Process.Start(FullURL(si.URL))
         End If
     End Sub
 
@@ -235,7 +235,7 @@ Partial Public Class frmCompetitors
     Private Sub lbYahoo_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbYahoo.DoubleClick
         If lbYahoo.SelectedIndex > -1 Then
             Dim si As SiteInfo = lbYahoo.SelectedItem
-            Process.Start(If(si.URL.StartsWith("https://"), "", "http://") & si.URL.Replace("http://", ""))
+            Process.Start(FullURL(si.URL))
         End If
     End Sub
 
